@@ -1,0 +1,50 @@
+Partial Class frmInstallationForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents gbProject As System.Windows.Forms.GroupBox
+    Friend WithEvents txtProjectName As System.Windows.Forms.TextBox
+    Friend WithEvents txtCompany As System.Windows.Forms.TextBox
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents toolsLogin As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoginToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProjectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddNewProjectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteProjectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveProjectToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveProjectAsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RowsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InsertRowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DelRowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ItemsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileLocationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ItemsToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpTopicsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProductLicenseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutAMMSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RefreshToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddSystemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteSystemToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents toolsAddNewProject As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolsDelProject As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolsSaveProject As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolsSaveProjectAs As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolsInsertRow As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolsDelRow As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolsViewRefresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolsItems As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolsAddSystem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolsDelSystem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents toolsClose As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btService As System.Windows.Forms.Button
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UsersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+End Class
