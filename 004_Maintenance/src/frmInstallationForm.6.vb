@@ -855,10 +855,6 @@ LocateDB:
         txtFormNo.Text = Format(Val(txtFormNo.Text), "0000")
     End Sub
 
-    Private Sub ViewRefreshToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshToolStripMenuItem.Click
-        AskToSave()
-        ViewRefresh()
-    End Sub
     ''' <summary>
     ''' Deletes every SystemInstalled row for SelFormNo, so SelFormNo must still hold the project's
     ''' number when this runs.
@@ -896,36 +892,6 @@ LocateDB:
     End Sub
 
 
-    ''' <summary>
-    ''' The child records go first while SelFormNo, SelCustomer and SelProject still identify the
-    ''' project. The Main row goes after them, and the selection is cleared last.
-    ''' </summary>
-    Private Sub DeleteFormToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteProjectToolStripMenuItem.Click
-
-        If MsgBox("Are you sure you want to delete this project " & SelProject & " ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            DeleteServiceHistory()
-            DeleteIems()
-            ' With SelSystem empty, the refresh below hides the items panel.
-            SelSystem = ""
-            DeleteSystemInstalled()
-            DeleteForm()
-            ' The selection is cleared before ViewRefresh, so the redraw shows the empty state and
-            ' not the deleted project.
-            SelCustomer = ""
-            SelProject = ""
-            ViewRefresh()
-            LoadCustTreeView(lblSelectedProjects.Text)
-            SelFormNo = 0
-            ShowForm()
-            ' The flags are cleared so the next AskToSave does not offer to save the deleted
-            ' project.
-            PageDataChanged = False
-            FormDataChanged = False
-        Else
-            Exit Sub
-        End If
-
-    End Sub
 
     ''' <summary>
     ''' The scroll bar value is the page number, and PageNo follows it.

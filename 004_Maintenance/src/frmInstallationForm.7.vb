@@ -501,9 +501,6 @@ Partial Public Class frmInstallationForm
         Next
     End Sub
 
-    Private Sub SaveProjectAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveProjectAsToolStripMenuItem.Click
-        frmSaveProjectAs.ShowDialog()
-    End Sub
 
     Private Sub TreeView1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TreeView1.Click
         UnSelCustomer()
@@ -714,8 +711,6 @@ Partial Public Class frmInstallationForm
         MainClass.cnn.Close()
     End Function
 
-    Private Sub FileLocationToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileLocationToolStripMenuItem.Click
-    End Sub
 
     Private Sub gbItems_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gbItems.Enter
 

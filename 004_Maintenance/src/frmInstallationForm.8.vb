@@ -645,19 +645,6 @@ Partial Public Class frmInstallationForm
     End Sub
 #End Region
 
-#Region "To delete the whole system"
-    Private Sub DeleteSystemToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteSystemToolStripMenuItem.Click
-        'Ask if user wants to save
-        Call AskToSave()
-        ' AskToSave has to run before DeleteSystem. In the other order the prompt would come after
-        ' the deletion. ViewRefresh runs last so the page is redrawn from whatever DeleteSystem
-        ' leaves.
-        Call DeleteSystem()
-        'Display empty page
-        Call ViewRefresh()
-    End Sub
-#End Region
-
 #Region "To Insert the row and delete the row"
     Private Sub InsertRowToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InsertRowToolStripMenuItem.Click
         ' Both row commands act on RowNo, the row last recorded as current, not on where the mouse

@@ -71,9 +71,6 @@ Partial Public Class frmInstallationForm
     Private RowNo As Integer
     Private CurNo As Integer
     Private PageNo As Integer
-    Private SelForeColor As Color
-    Private DefBackColor As Color
-    Private DefForeColor As Color
 
     Private SysName() As String
     Private SysFormNo() As String
