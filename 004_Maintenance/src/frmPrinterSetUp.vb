@@ -46,8 +46,9 @@ Public Class frmPrinterSetUp
         i = 0
         Dim hostSettings As HostViewSettings = objUserSettings.GetHostViewPreference(System.Net.Dns.GetHostName())
         ' Rows are filled by position: the i-th saved view goes into row i, whatever printer that
-        ' row's header names.
+        ' row's header names. Views beyond the printer rows get rows of their own.
         For Each view As ViewSetting In hostSettings.ViewSettings
+            If i = styleGrid.NewRowIndex Then styleGrid.Rows.Add()
             styleGrid.Rows(i).Cells(0).Value = view.PrinterCode
             styleGrid.Rows(i).Cells(1).Value = view.DefaultPrinter
             i += 1
@@ -76,6 +77,8 @@ Public Class frmPrinterSetUp
             ' workstation.
             hostSettings.HostName = System.Net.Dns.GetHostName()
             For Each Row As DataGridViewRow In Me.styleGrid.Rows
+                ' The grid's empty row for new entries is not a setting.
+                If Row.IsNewRow Then Continue For
                 Dim setting As New ViewSetting()
                 ' The view name and the printer code both come from the first column.
                 setting.ViewName = Row.Cells(0).Value
