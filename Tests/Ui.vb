@@ -156,7 +156,11 @@ Public Module Ui
         If Handlers.Count > 0 Then
             For Each Open As Form In OpenForms()
                 If Open.GetType() Is Handlers.Peek().Key AndAlso Open.Visible Then
-                    Handlers.Dequeue().Value.Invoke(Open)
+                    ' Run after this tick returns: Mono fires no tick while one runs, and the
+                    ' handler's message boxes and dialogs need the next ticks.
+                    Dim Act As Action(Of Form) = Handlers.Dequeue().Value
+                    Dim Target As Form = Open
+                    Open.BeginInvoke(Sub() Act(Target))
                     Return
                 End If
             Next

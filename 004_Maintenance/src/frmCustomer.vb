@@ -75,6 +75,7 @@ Public Class frmCustomer
         Next i
 
         Customer1.Delete()
+        frmAddProject.LoadCustomer()
     End Sub
 
     Private Sub Customer1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Customer1.Load
