@@ -12,6 +12,7 @@ Public Module Ui
     Private WithEvents Ticker As System.Windows.Forms.Timer
     Private ReadOnly Answers As New Queue(Of String)
     Private ReadOnly Handlers As New Queue(Of KeyValuePair(Of Type, Action(Of Form)))
+    Private HandlerFailure As Exception
 
     ''' <summary>The text of every message box shown in the current test, in order.</summary>
     Public ReadOnly Messages As New List(Of String)
@@ -38,6 +39,7 @@ Public Module Ui
                          Catch ex As Exception
                              Failure = ex
                          Finally
+                             If HandlerFailure IsNot Nothing Then Failure = HandlerFailure
                              Try
                                  CloseAll()
                              Catch ex As Exception
@@ -72,6 +74,7 @@ Public Module Ui
         Answers.Clear()
         Handlers.Clear()
         Messages.Clear()
+        HandlerFailure = Nothing
     End Sub
 
     ''' <summary>
@@ -114,7 +117,10 @@ Public Module Ui
         Next
     End Sub
 
-    ''' <summary>Runs Act on the next form of type T that opens (a dialog the program shows).</summary>
+    ''' <summary>
+    ''' Runs Act on the next form of type T that opens (a dialog the program shows). A failure in
+    ''' Act closes that form and fails the test.
+    ''' </summary>
     Public Sub OnForm(Of T As Form)(ByVal Act As Action(Of T))
         Handlers.Enqueue(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) Act(CType(f, T))))
     End Sub
@@ -160,7 +166,15 @@ Public Module Ui
                     ' handler's message boxes and dialogs need the next ticks.
                     Dim Act As Action(Of Form) = Handlers.Dequeue().Value
                     Dim Target As Form = Open
-                    Open.BeginInvoke(Sub() Act(Target))
+                    Open.BeginInvoke(New MethodInvoker(Sub()
+                                                           Try
+                                                               Act(Target)
+                                                           Catch ex As Exception
+                                                               ' Noted for the test, and the dialog closed so that it goes on.
+                                                               If HandlerFailure Is Nothing Then HandlerFailure = ex
+                                                               Target.Close()
+                                                           End Try
+                                                       End Sub))
                     Return
                 End If
             Next

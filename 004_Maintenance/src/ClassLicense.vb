@@ -409,7 +409,7 @@ Public Class ClassLicense
         For i = 0 To 3
             For j = 0 To 3
                 StaticArr(i, j) = Microsoft.VisualBasic.Left(tempCode1, 1)
-                tempCode1 = Microsoft.VisualBasic.Right(tempCode1, Len(tempCode1) - 1)
+                tempCode1 = Microsoft.VisualBasic.Mid(tempCode1, 2)
 
                 ' Change the temp value inside Static array with respective number
                 tempCode2 = StaticArr(i, j)
@@ -652,7 +652,7 @@ Public Class ClassLicense
         For i = 0 To 3
             For j = 0 To 3
                 StaticArr(i, j) = Microsoft.VisualBasic.Left(tempCode1, 1)
-                tempCode1 = Microsoft.VisualBasic.Right(tempCode1, Len(tempCode1) - 1)
+                tempCode1 = Microsoft.VisualBasic.Mid(tempCode1, 2)
 
                 ' Change the temp value inside Static array with respective number
                 tempCode2 = StaticArr(i, j)

@@ -139,8 +139,9 @@ Partial Public Class frmInstallationForm
         Exit Sub
 LocateDB:
         MsgBox("Cannot locate the database file")
-        ' The view is not reloaded after this dialog closes.
-        My.Forms.frmFileLocation.ShowDialog()
+        ' The view is not reloaded after this dialog closes. It is a new window, since the default
+        ' one may be the dialog whose OK led here, and that can't be shown again while it is open.
+        Call New frmFileLocation().ShowDialog()
     End Sub
     ''' <summary>
     ''' Searches the parallel arrays for the first entry whose customer and project both match.
