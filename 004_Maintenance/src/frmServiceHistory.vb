@@ -834,6 +834,7 @@ Public Class frmServiceHistory
         txtGbDate.Clear()
         txtGbSer.Clear()
         AddFlag = True
+        EditFlag = False
         gbAdd.Visible = True
     End Sub
     ''' <summary>
@@ -1285,11 +1286,12 @@ Public Class frmServiceHistory
         DisplayPage(PageNo)
     End Sub
     ''' <summary>
-    ''' Copies the selected row's text into the panel and sets EditFlag. RowNo is left as it is
-    ''' because Save needs it to find the hidden row number. With RowNo outside 1 to 10 nothing
-    ''' happens.
+    ''' Clears AddFlag, so OK saves only this edit, then copies the selected row's text into the
+    ''' panel and sets EditFlag. RowNo is left as it is because Save needs it to find the hidden
+    ''' row number. With RowNo outside 1 to 10 nothing else happens.
     ''' </summary>
     Private Sub EditData()
+        AddFlag = False
         Select Case RowNo
             Case 1
                 EditFlag = True
@@ -1361,6 +1363,7 @@ Public Class frmServiceHistory
         If txtDate1.Text <> "" And txtSer1.Text <> "" Then
             RowNo = 1
             EditFlag = True
+            AddFlag = False
             gbAdd.Visible = True
             txtGbDate.Text = txtDate1.Text
             txtGbSer.Text = txtSer1.Text
@@ -1371,6 +1374,7 @@ Public Class frmServiceHistory
         If txtDate2.Text <> "" And txtSer2.Text <> "" Then
             RowNo = 2
             EditFlag = True
+            AddFlag = False
             gbAdd.Visible = True
             txtGbDate.Text = txtDate2.Text
             txtGbSer.Text = txtSer2.Text
@@ -1381,6 +1385,7 @@ Public Class frmServiceHistory
         If txtDate3.Text <> "" And txtSer3.Text <> "" Then
             RowNo = 3
             EditFlag = True
+            AddFlag = False
             gbAdd.Visible = True
             txtGbDate.Text = txtDate3.Text
             txtGbSer.Text = txtSer3.Text
@@ -1391,6 +1396,7 @@ Public Class frmServiceHistory
         If txtDate4.Text <> "" And txtSer4.Text <> "" Then
             RowNo = 4
             EditFlag = True
+            AddFlag = False
             gbAdd.Visible = True
             txtGbDate.Text = txtDate4.Text
             txtGbSer.Text = txtSer4.Text
@@ -1401,6 +1407,7 @@ Public Class frmServiceHistory
         If txtDate5.Text <> "" And txtSer5.Text <> "" Then
             RowNo = 5
             EditFlag = True
+            AddFlag = False
             gbAdd.Visible = True
             txtGbDate.Text = txtDate5.Text
             txtGbSer.Text = txtSer5.Text
@@ -1411,6 +1418,7 @@ Public Class frmServiceHistory
         If txtDate6.Text <> "" And txtSer6.Text <> "" Then
             RowNo = 6
             EditFlag = True
+            AddFlag = False
             gbAdd.Visible = True
             txtGbDate.Text = txtDate6.Text
             txtGbSer.Text = txtSer6.Text
@@ -1421,6 +1429,7 @@ Public Class frmServiceHistory
         If txtDate7.Text <> "" And txtSer7.Text <> "" Then
             RowNo = 7
             EditFlag = True
+            AddFlag = False
             gbAdd.Visible = True
             txtGbDate.Text = txtDate7.Text
             txtGbSer.Text = txtSer7.Text
@@ -1431,6 +1440,7 @@ Public Class frmServiceHistory
         If txtDate8.Text <> "" And txtSer8.Text <> "" Then
             RowNo = 8
             EditFlag = True
+            AddFlag = False
             gbAdd.Visible = True
             txtGbDate.Text = txtDate8.Text
             txtGbSer.Text = txtSer8.Text
@@ -1441,6 +1451,7 @@ Public Class frmServiceHistory
         If txtDate9.Text <> "" And txtSer9.Text <> "" Then
             RowNo = 9
             EditFlag = True
+            AddFlag = False
             gbAdd.Visible = True
             txtGbDate.Text = txtDate9.Text
             txtGbSer.Text = txtSer9.Text
@@ -1451,6 +1462,7 @@ Public Class frmServiceHistory
         If txtDate10.Text <> "" And txtSer10.Text <> "" Then
             RowNo = 10
             EditFlag = True
+            AddFlag = False
             gbAdd.Visible = True
             txtGbDate.Text = txtDate10.Text
             txtGbSer.Text = txtSer10.Text
@@ -1512,11 +1524,10 @@ Public Class frmServiceHistory
         k = 1
         For i = 1 To PageListCount - 1
             For j = 0 To k - 1
-                ' Each entry is placed in front of the first kept entry dated more than one day
-                ' after it, because DateDiff(Day, a, b) counts the days from a to b. An entry 2
-                ' days earlier than a kept one moves ahead of it. An entry only 1 day earlier, or
-                ' on the same day, is not moved ahead of it by this test.
-                If DateDiff(DateInterval.Day, pDate(i), TempDate(j)) > 1 Then
+                ' Each entry is placed in front of the first kept entry dated after it, because
+                ' DateDiff(Day, a, b) counts the days from a to b. An entry on the same day as a
+                ' kept one goes after it, so entries of one day keep their table order.
+                If DateDiff(DateInterval.Day, pDate(i), TempDate(j)) > 0 Then
                     ' Shift from the top down so each slot is copied before it is overwritten. k
                     ' is at most PageListCount - 1 here, so l + 1 stays inside the arrays.
                     For l = k - 1 To j Step (-1)
@@ -1589,6 +1600,7 @@ NextRow:
         txtGbDate.Clear()
         txtGbSer.Clear()
         AddFlag = True
+        EditFlag = False
         gbAdd.Visible = True
     End Sub
 
