@@ -41,9 +41,10 @@ Public Module Data
         Return Values
     End Function
 
-    Public Function Items(ByVal List As ListBox) As List(Of String)
+    ''' <summary>The items of a list box or combo box.</summary>
+    Public Function Items(ByVal Box As Object) As List(Of String)
         Dim Values As New List(Of String)
-        For Each Item As Object In List.Items
+        For Each Item As Object In Box.Items
             Values.Add(CStr(Item))
         Next
         Return Values

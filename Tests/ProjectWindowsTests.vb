@@ -49,13 +49,13 @@ Public Class ProjectWindowsTests
                    Ui.OnForm(Of Maintenance.frmCustomer)(Sub(Form)
                                                              Form.Customer1.txtCustomer.Text = "Beta"
                                                              Form.ToolStripButton1.PerformClick()
-                                                             Offered.Add(Combo(AddProject.comCustomer))
+                                                             Offered.Add(Data.Items(AddProject.comCustomer))
                                                              Form.Customer1.lstCustomer.SelectedItem = "Acme"
                                                              Form.ToolStripButton2.PerformClick()
                                                              Form.Customer1.lstCustomer.SelectedItem = "Beta"
                                                              Ui.Answer("Yes")
                                                              Form.ToolStripButton2.PerformClick()
-                                                             Offered.Add(Combo(AddProject.comCustomer))
+                                                             Offered.Add(Data.Items(AddProject.comCustomer))
                                                              Form.ToolStripButton3.PerformClick()
                                                          End Sub)
                    Main.AddNewProjectToolStripMenuItem.PerformClick()
@@ -108,7 +108,7 @@ Public Class ProjectWindowsTests
                    Ui.OnForm(Of Maintenance.frmAddSystem)(Sub(Form)
                                                               Form.EditSystemHeadToolStripMenuItem.PerformClick()
                                                               Form.ViewRefreshToolStripMenuItem.PerformClick()
-                                                              Offered = Combo(Form.comSystem)
+                                                              Offered = Data.Items(Form.comSystem)
                                                               Form.comSystem.SelectedItem = "Alarm"
                                                               Form.ToolStripButton1.PerformClick()
                                                               Form.ToolStripButton1.PerformClick()
@@ -128,12 +128,4 @@ Public Class ProjectWindowsTests
                    Assert.Equal({"Alarm"}, Data.Items(Main.lstSystem))
                End Sub)
     End Sub
-
-    Private Shared Function Combo(ByVal Box As ComboBox) As List(Of String)
-        Dim Values As New List(Of String)
-        For Each Item As Object In Box.Items
-            Values.Add(CStr(Item))
-        Next
-        Return Values
-    End Function
 End Class
