@@ -170,18 +170,18 @@ Public Class CatalogueWindowsTests
                    Assert.Empty(Ui.Messages)
 
                    ' A missing file is reported, and the location is asked for again.
-                   Dim Again As Boolean = False
+                   Dim Again As Form = Nothing
                    Ui.OnForm(Of Maintenance.frmFileLocation)(Sub(Form)
                                                                  Form.txtFileLocation.Text = "Missing.mdb"
                                                                  Form.btOK.PerformClick()
                                                              End Sub)
                    Ui.OnForm(Of Maintenance.frmFileLocation)(Sub(Form)
-                                                                 Again = True
+                                                                 Again = Form
                                                                  Form.btCancel.PerformClick()
                                                              End Sub)
                    Main.FileLocationToolStripMenuItem.PerformClick()
                    Assert.Equal({"Cannot locate the database file"}, Ui.Messages)
-                   Assert.True(Again)
+                   Assert.True(Again.IsDisposed)
                End Sub)
     End Sub
 End Class

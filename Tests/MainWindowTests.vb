@@ -115,6 +115,7 @@ Public Class MainWindowTests
     Public Sub CalendarFillsTheDateBoxThatAskedForIt()
         Ui.Run(Sub()
                    Dim Main As Maintenance.frmInstallationForm = StartWithProjects()
+                   Assert.False(Main.MonthCalendar1.Visible)
                    Program.SelectProject(Main, "Acme\Soon")
                    Dim Picked As Date = Today.AddDays(-1)
                    Program.Click(Main.txtTo)
@@ -214,6 +215,65 @@ Public Class MainWindowTests
                    Assert.Equal({"Clean"}, Data.Column("Service", "Service"))
                    Assert.Equal({"Acme\Old", "Bolt\Later"}, Program.Tree(Main))
                    Assert.False(Main.SaveProjectToolStripMenuItem.Enabled)
+                   Assert.Equal("", Main.txtProjectName.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingATypeLeavesNoProjectOnScreen()
+        Ui.Run(Sub()
+                   Dim Main As Maintenance.frmInstallationForm = StartWithProjects()
+                   Program.SelectProject(Main, "Acme\Soon")
+                   Program.ShowType(Main, "Under warranty")
+                   Assert.Equal({"", "", "", ""}, {Main.txtProjectName.Text, Main.txtCompany.Text, Main.txtSiteName.Text, Main.txtTo.Text})
+                   Assert.Empty(Main.lstSystem.Items)
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Enter in row 4's quantity moves to row 5, and what is typed there stays in row 5.
+    ''' </summary>
+    <Fact>
+    Public Sub EnterInAQuantityMovesToTheNextRow()
+        Ui.Run(Sub()
+                   Dim Main As Maintenance.frmInstallationForm = StartWithProjects()
+                   Program.SelectProject(Main, "Acme\Soon")
+                   Main.lstSystem.SelectedItem = "Water"
+                   Program.Raise(Main.txtQty4, "OnGotFocus", EventArgs.Empty)
+                   Program.Key(Main.txtQty4, Keys.Enter)
+                   Main.txtIC5.Text = "C5"
+                   Program.Raise(Main.txtIC5, "OnKeyUp", New KeyEventArgs(Keys.D5))
+                   Program.Raise(Main.txtID5, "OnGotFocus", EventArgs.Empty)
+                   Main.txtID5.Text = "D5"
+                   Program.Raise(Main.txtID5, "OnKeyUp", New KeyEventArgs(Keys.D5))
+                   Main.SaveProjectToolStripMenuItem.PerformClick()
+                   Assert.Equal({"C5"}, Data.Column("ProjItems", "ItemCode"))
+                   Assert.Equal({"D5"}, Data.Column("ProjItems", "ItemDes"))
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' With the grid scrolled down two rows, the top visible row is item 3.
+    ''' </summary>
+    <Fact>
+    Public Sub InsertAndDeleteRowActOnTheSelectedItem()
+        Ui.Run(Sub()
+                   For I As Integer = 1 To 18
+                       Data.Add("ProjItems", "SlNo", I, "ItemCode", "IC" & I, "System", "Water", "FormNo", 2)
+                   Next
+                   Dim Main As Maintenance.frmInstallationForm = StartWithProjects()
+                   Program.SelectProject(Main, "Acme\Soon")
+                   Main.lstSystem.SelectedItem = "Water"
+                   Main.VScrollBar1.Value = 2
+                   Program.Raise(Main.Button1, "OnGotFocus", EventArgs.Empty)
+                   Main.DelRowToolStripMenuItem.PerformClick()
+                   Assert.Equal("IC4", Main.txtIC1.Text)
+                   Program.Key(Main.Button1, Keys.Insert)
+                   Assert.Equal({"", "IC4"}, {Main.txtIC1.Text, Main.txtIC2.Text})
+                   Main.SaveProjectToolStripMenuItem.PerformClick()
+                   Dim Kept As List(Of String) = Data.Column("ProjItems", "ItemCode")
+                   Assert.Equal({"IC1", "IC2", "IC4"}, Kept.GetRange(0, 3))
+                   Assert.Equal(17, Kept.Count)
                End Sub)
     End Sub
 End Class

@@ -55,8 +55,8 @@ Public Class OtherWindowsTests
     End Sub
 
     ''' <summary>
-    ''' Nothing in the program opens this window, so it is opened as its default instance. The
-    ''' machine may have no printers, and then all rows are the user's own.
+    ''' Opened twice from Data > Printer Setup. The machine may have no printers, and then all rows
+    ''' are the user's own.
     ''' </summary>
     <Fact>
     Public Sub PrinterSetupSavesThisHostsRowsAndShowsThemOnReopening()
@@ -70,9 +70,8 @@ Public Class OtherWindowsTests
                                                                  Grid.Rows.Add("L1", "Label printer")
                                                                  Form.btnOK.PerformClick()
                                                              End Sub)
-                   Dim First As Maintenance.frmPrinterSetUp = Maintenance.My.MyProject.Forms.frmPrinterSetUp
-                   Assert.Equal(DialogResult.OK, First.ShowDialog())
-                   First.Dispose()
+                   Dim Main As Maintenance.frmInstallationForm = Program.Start()
+                   Main.PrinterSetupToolStripMenuItem.PerformClick()
 
                    Dim Rows As New List(Of String)
                    Ui.OnForm(Of Maintenance.frmPrinterSetUp)(Sub(Form)
@@ -81,7 +80,7 @@ Public Class OtherWindowsTests
                                                                  Next
                                                                  Form.btnCancel.PerformClick()
                                                              End Sub)
-                   Assert.Equal(DialogResult.Cancel, Maintenance.My.MyProject.Forms.frmPrinterSetUp.ShowDialog())
+                   Main.PrinterSetupToolStripMenuItem.PerformClick()
                    Dim Expected As New List(Of String)
                    For i As Integer = 0 To Printers - 1
                        Expected.Add("C" & i & "|Printer " & i)

@@ -93,6 +93,36 @@ Public Class ProjectWindowsTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' After Save As, Delete Project removes the renamed project, not the other one whose name
+    ''' differs from the old name only in case.
+    ''' </summary>
+    <Fact>
+    Public Sub DeleteProjectAfterSaveAsDeletesTheRenamedProject()
+        Ui.Run(Sub()
+                   Data.Add("Customer", "CustomerName", "Acme")
+                   Data.Add("Main", "FormNo", 1, "ProjectName", "Tower A", "CustomerName", "Acme")
+                   Data.Add("Main", "FormNo", 2, "ProjectName", "tower a", "CustomerName", "Acme")
+                   Data.Add("SystemInstalled", "SystemName", "Fire", "FormNo", 1)
+                   Dim Main As Maintenance.frmInstallationForm = Program.Start()
+                   Program.Login(Main)
+                   Program.ShowType(Main, "All")
+                   Program.SelectProject(Main, "Acme\Tower A")
+                   Ui.OnForm(Of Maintenance.frmSaveProjectAs)(Sub(Form)
+                                                                  Form.txtNewProjName.Text = "Cold Room"
+                                                                  Form.btApply.PerformClick()
+                                                              End Sub)
+                   Main.SaveProjectAsToolStripMenuItem.PerformClick()
+                   Assert.Equal("Cold Room", Main.txtProjectName.Text)
+
+                   Ui.Answer("Yes")
+                   Main.DeleteProjectToolStripMenuItem.PerformClick()
+                   Assert.Equal({"Are you sure you want to delete this project Cold Room ?"}, Ui.Messages)
+                   Assert.Equal({"tower a"}, Data.Column("Main", "ProjectName"))
+                   Assert.Empty(Data.Column("SystemInstalled", "SystemName"))
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub AddSystemAddsASystemHeadToTheSelectedProject()
         Ui.Run(Sub()

@@ -225,6 +225,7 @@ Public Class ClassLicense
         frmInstallationForm.LoginToolStripMenuItem.Enabled = True
         frmInstallationForm.toolsLogin.Enabled = True
         frmInstallationForm.FileLocationToolStripMenuItem.Enabled = True
+        frmInstallationForm.PrinterSetupToolStripMenuItem.Enabled = True
         frmInstallationForm.HelpTopicsToolStripMenuItem.Enabled = True
     End Sub
 
@@ -235,6 +236,7 @@ Public Class ClassLicense
         frmInstallationForm.LoginToolStripMenuItem.Enabled = False
         frmInstallationForm.toolsLogin.Enabled = False
         frmInstallationForm.FileLocationToolStripMenuItem.Enabled = False
+        frmInstallationForm.PrinterSetupToolStripMenuItem.Enabled = False
         frmInstallationForm.HelpTopicsToolStripMenuItem.Enabled = False
     End Sub
 

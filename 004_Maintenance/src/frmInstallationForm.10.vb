@@ -6,6 +6,8 @@ Partial Public Class frmInstallationForm
     Private Sub frmInstallationForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ArrangeControls()
         ArrangeGbItems()
+        ' Shown only when a date box is clicked.
+        MonthCalendar1.Visible = False
         ViewRefresh()
         ' The window starts logged out.
         frmLogin.LogIn("")
@@ -167,12 +169,13 @@ Partial Public Class frmInstallationForm
 
     ''' <summary>
     ''' Lists the systems of the selected project and enables the commands that need one. With
-    ''' SelFormNo 0 no project is selected.
+    ''' SelFormNo 0 no project is selected, and the project boxes are emptied.
     ''' </summary>
     Public Sub ShowForm()
         Dim I As Integer
         Dim HasProject As Boolean = SelFormNo <> 0
 
+        If Not HasProject Then ClearForm()
         SaveProjectToolStripMenuItem.Enabled = HasProject
         SaveProjectAsToolStripMenuItem.Enabled = HasProject
         DeleteProjectToolStripMenuItem.Enabled = HasProject

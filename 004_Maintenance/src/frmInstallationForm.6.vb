@@ -140,8 +140,11 @@ Partial Public Class frmInstallationForm
 LocateDB:
         MsgBox("Cannot locate the database file")
         ' The view is not reloaded after this dialog closes. It is a new window, since the default
-        ' one may be the dialog whose OK led here, and that can't be shown again while it is open.
-        Call New frmFileLocation().ShowDialog()
+        ' one may be the dialog whose OK led here, and that can't be shown again while it is open;
+        ' it is disposed when it closes.
+        Using Asked As New frmFileLocation
+            Asked.ShowDialog()
+        End Using
     End Sub
     ''' <summary>
     ''' Searches the parallel arrays for the first entry whose customer and project both match.
@@ -1145,10 +1148,10 @@ LocateDB:
         Select Case e.KeyCode
 
             Case Keys.Insert
-                InsertRow(RowNo)
+                InsertRow(PageNo + RowNo)
 
             Case Keys.Delete
-                DelRow(RowNo)
+                DelRow(PageNo + RowNo)
         End Select
     End Sub
 

@@ -220,7 +220,6 @@ Partial Public Class frmInstallationForm
                         txtIC4.Focus()
                     Case 3
                         txtIC5.Focus()
-                        RowNo = RowNo + 1
                     Case 4
                         txtIC6.Focus()
                     Case 5

@@ -647,13 +647,13 @@ Partial Public Class frmInstallationForm
 
 #Region "To Insert the row and delete the row"
     Private Sub InsertRowToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InsertRowToolStripMenuItem.Click
-        ' Both row commands act on RowNo, the row last recorded as current, not on where the mouse
-        ' is.
-        Call InsertRow(RowNo)
+        ' Both row commands act on the item of RowNo, the row last recorded as current, not on
+        ' where the mouse is.
+        Call InsertRow(PageNo + RowNo)
     End Sub
 
     Private Sub DeleteRowToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DelRowToolStripMenuItem.Click
-        Call DelRow(RowNo)
+        Call DelRow(PageNo + RowNo)
     End Sub
 #End Region
 

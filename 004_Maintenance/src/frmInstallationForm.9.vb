@@ -146,13 +146,13 @@ Partial Public Class frmInstallationForm
     End Sub
 
     Private Sub toolsInsertRow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolsInsertRow.Click
-        ' Acts on the row number held in RowNo.
-        InsertRow(RowNo)
+        ' Acts on the item of the row held in RowNo.
+        InsertRow(PageNo + RowNo)
 
     End Sub
 
     Private Sub toolsDelRow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolsDelRow.Click
-        DelRow(RowNo)
+        DelRow(PageNo + RowNo)
     End Sub
 
     Private Sub toolsViewRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolsViewRefresh.Click
@@ -169,6 +169,13 @@ Partial Public Class frmInstallationForm
     Private Sub FileLocationToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileLocationToolStripMenuItem.Click
         AskToSave()
         frmFileLocation.ShowDialog()
+    End Sub
+
+    Private Sub PrinterSetupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrinterSetupToolStripMenuItem.Click
+        ' A new window each time: its Load adds the grid's columns.
+        Using Setup As New frmPrinterSetUp
+            Setup.ShowDialog()
+        End Using
     End Sub
 
     Private Sub HelpTopicsToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpTopicsToolStripMenuItem.Click

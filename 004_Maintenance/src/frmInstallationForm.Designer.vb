@@ -47,6 +47,7 @@ Partial Class frmInstallationForm
         Me.DelRowToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ItemsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FileLocationToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PrinterSetupToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ItemsToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.RefreshToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -532,7 +533,7 @@ Partial Class frmInstallationForm
         '
         'ItemsToolStripMenuItem
         '
-        Me.ItemsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileLocationToolStripMenuItem, Me.ItemsToolStripMenuItem1})
+        Me.ItemsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileLocationToolStripMenuItem, Me.PrinterSetupToolStripMenuItem, Me.ItemsToolStripMenuItem1})
         Me.ItemsToolStripMenuItem.Name = "ItemsToolStripMenuItem"
         Me.ItemsToolStripMenuItem.Size = New System.Drawing.Size(42, 20)
         Me.ItemsToolStripMenuItem.Text = "Data"
@@ -543,6 +544,12 @@ Partial Class frmInstallationForm
         Me.FileLocationToolStripMenuItem.Name = "FileLocationToolStripMenuItem"
         Me.FileLocationToolStripMenuItem.Size = New System.Drawing.Size(144, 22)
         Me.FileLocationToolStripMenuItem.Text = "File Location"
+        '
+        'PrinterSetupToolStripMenuItem
+        '
+        Me.PrinterSetupToolStripMenuItem.Name = "PrinterSetupToolStripMenuItem"
+        Me.PrinterSetupToolStripMenuItem.Size = New System.Drawing.Size(144, 22)
+        Me.PrinterSetupToolStripMenuItem.Text = "Printer Setup"
         '
         'ItemsToolStripMenuItem1
         '

@@ -60,7 +60,7 @@ Partial Public Class frmInstallationForm
     Private FormListCount As Integer
     Private wFormNo() As String
     Private SelCustomer As String
-    Private SelProject As String
+    Friend SelProject As String
     ''' <summary>
     ''' SelFormNo is an Integer while FormNo holds String values, so matching one against the other
     ''' needs a conversion in one direction. It is Public, so code outside this form can set it.

@@ -148,7 +148,10 @@ Public Class frmSaveProjectAs
 
             Next
             MainClass.cnn.Close()
-            ' The main form's list and customer tree are refreshed so they show the stored name.
+            ' The main form holds the new name of its project, and its list and customer tree are
+            ' refreshed so they show the stored name.
+            My.Forms.frmInstallationForm.SelProject = txtNewProjName.Text
+            My.Forms.frmInstallationForm.txtProjectName.Text = txtNewProjName.Text
             My.Forms.frmInstallationForm.ViewRefresh()
             My.Forms.frmInstallationForm.LoadCustTreeView("All")
             Me.Close()
