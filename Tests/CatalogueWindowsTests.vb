@@ -64,6 +64,26 @@ Public Class CatalogueWindowsTests
                End Sub)
     End Sub
 
+    ''' <summary>With no row chosen, Save writes nothing and Delete deletes nothing.</summary>
+    <Fact>
+    Public Sub ItemSaveAndDeleteWithNoRowChosen()
+        Ui.Run(Sub()
+                   Data.Add("Supplier", "SupplierName", "Acme")
+                   Data.Add("Items", "ItemCode", "C1", "ItemDescription", "Cable", "Supplier", "Acme", "RecNo", "0")
+                   Dim Form As Maintenance.frmItems = OpenItems()
+                   Dim Items1 As Items.Items = Form.Items1
+                   Items1.comSupplier.SelectedItem = "Acme"
+                   Items1.txtItemCode.Text = "C2"
+                   Items1.txtItemDes.Text = "Pump"
+                   Form.ToolStripButton2.PerformClick()
+                   Items1.txtItemCode.Text = "C2"
+                   Ui.Answer("Yes")
+                   Form.ToolStripButton3.PerformClick()
+                   Assert.Equal({"Are you sure you want to delete this item?"}, Ui.Messages)
+                   Assert.Equal({"Cable"}, Data.Column("Items", "ItemDescription"))
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub SupplierAddAndDeleteOnlyWithoutItems()
         Ui.Run(Sub()
@@ -170,8 +190,9 @@ Public Class CatalogueWindowsTests
                    Assert.Empty(Ui.Messages)
 
                    ' A missing file is reported, and the location is asked for again.
-                   Dim Again As Form = Nothing
+                   Dim First As Form = Nothing, Again As Form = Nothing
                    Ui.OnForm(Of Maintenance.frmFileLocation)(Sub(Form)
+                                                                 First = Form
                                                                  Form.txtFileLocation.Text = "Missing.mdb"
                                                                  Form.btOK.PerformClick()
                                                              End Sub)
@@ -181,7 +202,8 @@ Public Class CatalogueWindowsTests
                                                              End Sub)
                    Main.FileLocationToolStripMenuItem.PerformClick()
                    Assert.Equal({"Cannot locate the database file"}, Ui.Messages)
-                   Assert.True(Again.IsDisposed)
+                   ' Both windows are disposed when they close.
+                   Assert.True(First.IsDisposed And Again.IsDisposed)
                End Sub)
     End Sub
 End Class

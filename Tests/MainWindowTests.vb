@@ -227,6 +227,7 @@ Public Class MainWindowTests
                    Program.ShowType(Main, "Under warranty")
                    Assert.Equal({"", "", "", ""}, {Main.txtProjectName.Text, Main.txtCompany.Text, Main.txtSiteName.Text, Main.txtTo.Text})
                    Assert.Empty(Main.lstSystem.Items)
+                   Assert.False(Main.btService.Enabled)
                End Sub)
     End Sub
 

@@ -197,6 +197,7 @@ Public Class frmAddSystem
 
     Private Sub EditSystemHeadToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditSystemHeadToolStripMenuItem.Click
         frmSystemInstalled.ShowDialog()
+        frmSystemInstalled.Dispose()
     End Sub
 
     Private Sub ViewRefreshToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ViewRefreshToolStripMenuItem.Click

@@ -184,6 +184,7 @@ Partial Public Class frmInstallationForm
         toolsSaveProjectAs.Enabled = HasProject
         toolsDelProject.Enabled = HasProject
         toolsAddSystem.Enabled = HasProject
+        btService.Enabled = HasProject
 
         lstSystem.Items.Clear()
         For I = 0 To SysListCount - 1

@@ -722,6 +722,7 @@ Partial Public Class frmInstallationForm
     Private Sub btService_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btService.Click
         frmServiceHistory.SelFormNo = SelFormNo
         frmServiceHistory.ShowDialog()
+        frmServiceHistory.Dispose()
     End Sub
 
     ''' <summary>

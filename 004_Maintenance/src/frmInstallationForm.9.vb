@@ -17,6 +17,7 @@ Partial Public Class frmInstallationForm
 
     Private Sub LoginToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoginToolStripMenuItem.Click
         frmLogin.ShowDialog()
+        frmLogin.Dispose()
     End Sub
 
     Private Sub toolsClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolsClose.Click
@@ -28,14 +29,17 @@ Partial Public Class frmInstallationForm
     Private Sub AddNewProjectToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNewProjectToolStripMenuItem.Click
         AskToSave()
         frmAddProject.ShowDialog()
+        frmAddProject.Dispose()
     End Sub
 
     Private Sub ProductLicenseToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProductLicenseToolStripMenuItem.Click
         frmLicense.ShowDialog()
+        frmLicense.Dispose()
     End Sub
 
     Private Sub AboutAMMSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutAMMSToolStripMenuItem.Click
         AboutBox1.ShowDialog()
+        AboutBox1.Dispose()
     End Sub
 
     Private Sub ItemsToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemsToolStripMenuItem1.Click
@@ -53,6 +57,7 @@ Partial Public Class frmInstallationForm
 
     Private Sub AddSystemToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddSystemToolStripMenuItem.Click
         frmAddSystem.ShowDialog()
+        frmAddSystem.Dispose()
     End Sub
 
     Private Sub RefreshToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RefreshToolStripMenuItem.Click
@@ -92,17 +97,20 @@ Partial Public Class frmInstallationForm
 
     Private Sub SaveProjectAsToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveProjectAsToolStripMenuItem.Click
         frmSaveProjectAs.ShowDialog()
+        frmSaveProjectAs.Dispose()
     End Sub
 
 #Region " Toolbar buttons "
     Private Sub ToolsAddNewProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolsAddNewProject.Click
         AskToSave()
         frmAddProject.ShowDialog()
+        frmAddProject.Dispose()
 
     End Sub
 
     Private Sub toolsLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolsLogin.Click
         frmLogin.ShowDialog()
+        frmLogin.Dispose()
     End Sub
 
     Private Sub toolsDelProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolsDelProject.Click
@@ -133,10 +141,12 @@ Partial Public Class frmInstallationForm
 
     Private Sub toolsSaveProjectAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolsSaveProjectAs.Click
         frmSaveProjectAs.ShowDialog()
+        frmSaveProjectAs.Dispose()
     End Sub
 
     Private Sub toolsAddSystem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolsAddSystem.Click
         frmAddSystem.ShowDialog()
+        frmAddSystem.Dispose()
     End Sub
 
     Private Sub toolsDelSystem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles toolsDelSystem.Click
@@ -169,6 +179,7 @@ Partial Public Class frmInstallationForm
     Private Sub FileLocationToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FileLocationToolStripMenuItem.Click
         AskToSave()
         frmFileLocation.ShowDialog()
+        frmFileLocation.Dispose()
     End Sub
 
     Private Sub PrinterSetupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrinterSetupToolStripMenuItem.Click

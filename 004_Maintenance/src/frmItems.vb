@@ -68,6 +68,7 @@ Public Class frmItems
     Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' Opened modally, so the item list waits until supplier editing ends.
         frmSupplier.ShowDialog()
+        frmSupplier.Dispose()
     End Sub
 
     Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
