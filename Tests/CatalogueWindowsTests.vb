@@ -160,6 +160,20 @@ Public Class CatalogueWindowsTests
                    Assert.True(Main.toolsItems.Enabled)
                    Assert.False(Main.UsersToolStripMenuItem.Enabled)
                    Assert.Equal(2, Ui.Messages.Count)
+
+                   ' A changed name matches no user: nothing is written, and Yes on closing keeps
+                   ' the window and the edit.
+                   Form.lstUsers.SelectedItem = "Bob"
+                   Form.txtUserName.Text = "Rob"
+                   Program.Raise(Form.txtUserName, "OnKeyUp", New KeyEventArgs(Keys.R))
+                   Form.tsSave.PerformClick()
+                   Assert.Equal("This user name does not exist. Please use Add New to add a new user", Ui.Messages.Last())
+                   Ui.Answer("Yes")
+                   Form.tsClose.PerformClick()
+                   Assert.Equal(5, Ui.Messages.Count)
+                   Assert.True(Form.Visible)
+                   Assert.Equal("Rob", Form.txtUserName.Text)
+                   Assert.Equal({Code.EncryptPassword("Administrator"), Code.EncryptPassword("Bob")}, Data.Column("Users", "UserName"))
                End Sub)
     End Sub
 

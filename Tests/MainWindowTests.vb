@@ -145,6 +145,10 @@ Public Class MainWindowTests
                    Program.Key(Main.txtIC1, Keys.F1)
                    Assert.True(Main.SelectItems1.Visible)
                    Main.SelectItems1.comSupplier.SelectedItem = "Sup"
+                   ' Enter on a blank row below the list, with no item chosen, picks nothing.
+                   Program.Click(Main.SelectItems1.txtIC5)
+                   Program.Key(Main.SelectItems1.txtIC5, Keys.Enter)
+                   Assert.Equal("", Main.txtIC1.Text)
                    Program.Click(Main.SelectItems1.txtIC1)
                    Program.Key(Main.SelectItems1.txtIC1, Keys.Enter)
                    Assert.Equal("IC1", Main.txtIC1.Text)
@@ -250,6 +254,35 @@ Public Class MainWindowTests
                    Main.SaveProjectToolStripMenuItem.PerformClick()
                    Assert.Equal({"C5"}, Data.Column("ProjItems", "ItemCode"))
                    Assert.Equal({"D5"}, Data.Column("ProjItems", "ItemDes"))
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Items with SlNos 1 and 3 fill grid rows 1 and 2. Backspace in a code or description box is
+    ''' an edit, offered for saving when the system changes.
+    ''' </summary>
+    <Fact>
+    Public Sub ItemsShowInSerialOrderAndBackspaceEditsAreSaved()
+        Ui.Run(Sub()
+                   Data.Add("ProjItems", "SlNo", 1, "ItemCode", "IC1", "ItemDes", "Pump", "System", "Water", "FormNo", 2)
+                   Data.Add("ProjItems", "SlNo", 3, "ItemCode", "IC3", "ItemDes", "Valve", "System", "Water", "FormNo", 2)
+                   Dim Main As Maintenance.frmInstallationForm = StartWithProjects()
+                   Program.SelectProject(Main, "Acme\Soon")
+                   Main.lstSystem.SelectedItem = "Water"
+                   Assert.Equal({"IC1", "IC3"}, {Main.txtIC1.Text, Main.txtIC2.Text})
+
+                   For Each Box As TextBox In {Main.txtIC1, Main.txtID2}
+                       Main.lstSystem.SelectedItem = "Water"
+                       Program.Raise(Box, "OnGotFocus", EventArgs.Empty)
+                       Box.Text = Box.Text.Remove(Box.Text.Length - 1)
+                       Program.Key(Box, Keys.Back)
+                       Program.Raise(Box, "OnKeyUp", New KeyEventArgs(Keys.Back))
+                       Ui.Answer("Yes")
+                       Main.lstSystem.SelectedItem = "Fire"
+                   Next
+                   Assert.Equal({"Do you want to save the items?", "Do you want to save the items?"}, Ui.Messages)
+                   Assert.Equal({"IC", "IC3"}, Data.Column("ProjItems", "ItemCode"))
+                   Assert.Equal({"Pump", "Valv"}, Data.Column("ProjItems", "ItemDes"))
                End Sub)
     End Sub
 

@@ -1021,7 +1021,8 @@ Partial Public Class Items
     Private Sub VScrollBar1_Scroll(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles VScrollBar1.Scroll
 
         ' PageNo is the index of the top item, not a page count. A value of 5 shows items 5 to 24.
-        PageNo = VScrollBar1.Value
+        ' Value changes only after this event, so the new position is taken from e.
+        PageNo = e.NewValue
 
         Call DisplayPage(PageNo)
         Call UnSelectRow(SelRowNo)

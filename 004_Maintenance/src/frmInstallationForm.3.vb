@@ -36,24 +36,22 @@ Partial Public Class frmInstallationForm
                 PgCounter = PgCounter + 1
             End If
         Next
-        ' PgCounter only sets how many slots are searched. With SlNos 1, 2 and 4 for the chosen
-        ' system, PgCounter is 3. Slots 0 and 1 fill, slot 2 stays blank from ClearPageMemory, and
-        ' SlNo 4 is never shown.
+        ' The chosen system's rows in the order of their SlNo values; rows with the same value keep
+        ' their order in the list. With SlNos 1, 2 and 4, SlNo 4 goes to slot 2.
+        Dim SlNoOrder As List(Of Integer) = (From r In Enumerable.Range(0, ArrayListCount) Where SelSystem = aSystem(r) Order By Val(aSlNo(r)) Select r).ToList()
         For tctr = 0 To PgCounter - 1
             Dim ttctr As Integer
             For ttctr = 0 To ArrayListCount - 1
-                ' Page slot tctr takes the row whose SlNo has the numeric value tctr + 1, so rows
-                ' are placed by serial number, not by their order in the table. Val reads only the
-                ' leading digits, so "3a" counts as 3, and a blank or non-numeric SlNo gives 0 and
-                ' never matches.
-                If SelSystem = aSystem(ttctr) And tctr + 1 = Val(aSlNo(ttctr)) Then
+                ' Page slot tctr takes the row that is tctr-th in SlNo order, so rows are placed by
+                ' serial number, not by their order in the table. Val reads only the leading
+                ' digits, so "3a" counts as 3, and a blank or non-numeric SlNo counts as 0.
+                If SelSystem = aSystem(ttctr) And ttctr = SlNoOrder(tctr) Then
                     pSlNo(tctr) = aSlNo(ttctr)
                     pItemCode(tctr) = aItemCode(ttctr)
                     pItemDes(tctr) = aItemDes(ttctr)
                     pQty(tctr) = aQty(ttctr)
                     pSel(tctr) = False
-                    ' Leaves the inner search at the first match. If two rows of the same system
-                    ' share a SlNo, only the earlier one in the list is used.
+                    ' Leaves the inner search at the match.
                     GoTo gg
                 End If
             Next

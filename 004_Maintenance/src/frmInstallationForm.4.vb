@@ -409,7 +409,7 @@ Partial Public Class frmInstallationForm
         With gbReferences
             .Left = Vl
             .Top = Vt
-            .Width = Vl + lblQtNo.Width + Hl + txtQtNo.Width + 10
+            .Width = Vl + lblQtNo.Width + Hl + My_FCLeft + 10
             ' Three rows: 20 + 75 + 10 = 105.
             .Height = My_FCtop + (spacing * 3) + 10
         End With

@@ -37,7 +37,7 @@ Partial Public Class frmInstallationForm
             Case Keys.End
                 PageEnd()
             Case Keys.Back
-                Exit Sub
+                PageDataChanged = True
             Case Else
                 PageDataChanged = True
         End Select
@@ -165,7 +165,7 @@ Partial Public Class frmInstallationForm
             Case Keys.End
                 PageEnd()
             Case Keys.Back
-                Exit Sub
+                PageDataChanged = True
             Case Else
                 PageDataChanged = True
         End Select

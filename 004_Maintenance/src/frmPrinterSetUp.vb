@@ -41,7 +41,10 @@ Public Class frmPrinterSetUp
         For i = 0 To PrinterSettings.InstalledPrinters.Count - 1
             styleGrid.Rows.Add("row" & i.ToString)
             styleGrid.Rows(i).HeaderCell.Value = PrinterSettings.InstalledPrinters.Item(i)
+            ListBox1.Items.Add(PrinterSettings.InstalledPrinters.Item(i))
         Next
+        ' The saved printer is selected, so OK keeps it; -1 is the default printer.
+        If lngSelected < ListBox1.Items.Count Then ListBox1.SelectedIndex = lngSelected
 
         i = 0
         Dim hostSettings As HostViewSettings = objUserSettings.GetHostViewPreference(System.Net.Dns.GetHostName())

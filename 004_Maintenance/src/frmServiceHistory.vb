@@ -42,12 +42,12 @@ Public Class frmServiceHistory
 
     ''' <summary>
     ''' Reloads from the table, filters and sorts for SelFormNo, then redraws starting at entry
-    ''' CurNo.
+    ''' PageNo, where the view stood.
     ''' </summary>
     Private Sub ViewRefresh()
         LoadData()
         LoadPage()
-        DisplayPage(CurNo)
+        DisplayPage(PageNo)
     End Sub
     ''' <summary>
     ''' Rebuilds the p* arrays from the s* arrays, keeping only entries whose FormNo equals
@@ -233,6 +233,7 @@ Public Class frmServiceHistory
             sFormNo(i) = MainClass.Record.Fields("FormNo").Value
             MainClass.Record.MoveNext()
         Next i
+        MainClass.cnn.Close()
     End Sub
     ''' <summary>
     ''' Runs the add branch when AddFlag is set and the edit branch when EditFlag is set, clearing

@@ -135,7 +135,7 @@ Public Class frmUsers
 
         With lblPassword
             .Left = lblUserName.Left
-            .Top = txtPassword.Top
+            .Top = txtUserName.Bottom + 10
         End With
         With txtPassword
             .Left = txtUserName.Left
@@ -146,7 +146,7 @@ Public Class frmUsers
         End With
         With lblConfirmPassword
             .Left = lblPassword.Left
-            .Top = txtConfirmPassword.Top
+            .Top = txtPassword.Bottom + 10
         End With
         With txtConfirmPassword
             .Left = txtPassword.Left
@@ -180,6 +180,8 @@ Public Class frmUsers
             Select Case Ans
                 Case MsgBoxResult.Yes
                     Call Save()
+                    ' A refused save leaves DataChanged set and the window open.
+                    e.Cancel = DataChanged
 
                 Case MsgBoxResult.No
                     ' Do nothing
@@ -314,6 +316,10 @@ Public Class frmUsers
                 End If
             Next t
             MainClass.cnn.Close()
+            If t = MainClass.Record.RecordCount Then
+                MsgBox("This user name does not exist. Please use Add New to add a new user")
+                Exit Sub
+            End If
             ViewRefresh()
             DataChanged = False
         End If
@@ -334,6 +340,7 @@ Public Class frmUsers
 
     Private Sub lstUsers_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstUsers.SelectedIndexChanged
         Call DisplayPage(lstUsers.Text)
+        AddNewFlag = False
 
     End Sub
 

@@ -59,8 +59,8 @@ Partial Public Class SelectItems
         Y = Y + txtHItemCode.Height - 1
 
         With VScrollBar1
-            ' The bar is placed from the fixed column widths rather than the resized description
-            ' width.
+            ' ItemDesColWidth returns the description width just worked out from the control's
+            ' width, so the bar stays at the right of the resized column.
             .Left = StarX - 1 + ItemCodeColWidth + ItemDesColWidth
             .Top = Y
             .Width = 20
@@ -900,10 +900,9 @@ Partial Public Class SelectItems
         ReturnItemCode = ""
 
         For i = 0 To PageListCount - 1
-            ' Val gives 0 for empty or non-numeric text, and with Option Strict Off the string
-            ' RecNo is converted for a numeric compare. Only the current supplier's list is
-            ' searched, so a record outside it yields "".
-            If Val(txtRecMain.Text) = pRecNo(i) Then
+            ' The record numbers are compared as text, so an empty txtRecMain matches no item.
+            ' Only the current supplier's list is searched, so a record outside it yields "".
+            If txtRecMain.Text = pRecNo(i) Then
                 ReturnItemCode = pItemCode(i)
                 Exit For
             End If
@@ -924,7 +923,7 @@ Partial Public Class SelectItems
         ReturnItemDes = ""
 
         For i = 0 To PageListCount - 1
-            If Val(txtRecMain.Text) = pRecNo(i) Then
+            If txtRecMain.Text = pRecNo(i) Then
                 ReturnItemDes = pItemDescription(i)
                 Exit For
             End If
@@ -971,8 +970,8 @@ Partial Public Class SelectItems
     End Sub
 
     ''' <summary>
-    ''' Rows 1 to 19 move focus to their code box; any other value, including 0 and 20, sends focus
-    ''' to the supplier box.
+    ''' Rows 1 to 20 move focus to their code box; any other value, including 0, sends focus to the
+    ''' supplier box.
     ''' </summary>
     Public Sub SetFocus()
 
@@ -1015,6 +1014,8 @@ Partial Public Class SelectItems
                 txtIC18.Focus()
             Case 19
                 txtIC19.Focus()
+            Case 20
+                txtIC20.Focus()
             Case Else
                 comSupplier.Focus()
         End Select
@@ -1035,8 +1036,9 @@ Partial Public Class SelectItems
     Private Sub VScrollBar1_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles VScrollBar1.Scroll
 
         ' The scroll value is the index of the first item shown, not a page count; a value of 7
-        ' puts item 7 in row 1 and item 26 in row 20.
-        PageNo = VScrollBar1.Value
+        ' puts item 7 in row 1 and item 26 in row 20. Value changes only after this event, so the
+        ' new position is taken from e.
+        PageNo = e.NewValue
         DisplayPage(PageNo)
         ' After scrolling, the row number no longer points at the same item, so the highlight is
         ' dropped.
