@@ -50,9 +50,8 @@ Public Class SystemInstalled
 
         cnn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & FileName & ";Persist Security Info=false"
         cnn.Open()
-        ' Cursor type 3 is static and lock type 3 is optimistic; the static cursor gives the loops
-        ' below a real RecordCount.
-        Record.Open("SystemHead", cnn, 3, 3)
+        ' The static cursor gives the loops below a real RecordCount.
+        Record.Open("SystemHead", cnn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
     End Sub
 
     Public Sub Delete()
