@@ -7,7 +7,6 @@ Public Class SystemInstalled
 
 
     Public Sub LoadData()
-        Dim RecordCount As Integer = 0
         Dim i As Integer = 0
 
         OpenRecord()
