@@ -140,8 +140,8 @@ Public Class SystemInstalled
         Dim Y As Integer = 10
 
         With lblSystem
-            .Left = Y
-            .Top = X
+            .Left = X
+            .Top = Y
             ' With a 48-pixel label, the text box starts at 10 + 48 + 20 = 78.
             X = X + .Width + 20
 
