@@ -168,24 +168,24 @@ Public Class SystemInstalled
     End Sub
 
 
-    Private Sub Company_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SystemInstalled_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call ArrangeControls()
 
 
     End Sub
 
-    Private Sub Company_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub SystemInstalled_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Call ArrangeControls()
     End Sub
 
     ''' <summary>
     ''' Selecting a name fills the text box, which Add and Delete read.
     ''' </summary>
-    Private Sub lstSupplier_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstSystem.SelectedIndexChanged
+    Private Sub lstSystem_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstSystem.SelectedIndexChanged
         txtSystem.Text = lstSystem.Text
     End Sub
 
-    Private Sub txtSupplier_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSystem.Click
+    Private Sub txtSystem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSystem.Click
         txtSystem.Text = ""
     End Sub
 End Class
