@@ -12,18 +12,15 @@ Public Class Customer
     End Property
     Public Sub LoadData()
         'Load Customers to listbox
-        Dim count As Integer = 0 'display data to listbox
-        Dim num2, num As Integer
+        Dim row As Integer = 0 'display data to listbox
         OpenRecord()
         lstCustomer.Items.Clear()
         txtCustomer.Text = ""
-        num = 0
-        ' On an empty table this is -1, so the loop adds nothing.
-        num2 = Record.RecordCount - 1
-        For count = num To num2
+        ' On an empty table the upper bound is -1, so the loop adds nothing.
+        For row = 0 To Record.RecordCount - 1
             lstCustomer.Items.Add(CType(Record.Fields("CustomerName").Value, Object))
             Record.MoveNext()
-        Next count
+        Next row
         ' Every operation opens its own connection through OpenRecord and closes it when done.
         cnn.Close()
 
@@ -51,7 +48,7 @@ Public Class Customer
     End Sub
     Public Sub Delete()
         'Used to delete Customer from Customers
-        Dim num2, num, num3 As Integer
+        Dim row As Integer
 
         If txtCustomer.Text = "" Then
             MsgBox("Please enter supplier name")
@@ -61,10 +58,7 @@ Public Class Customer
         If MsgBox("Are you sure you want to delete this supplier?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "Delete Supplier") = MsgBoxResult.Yes Then
             OpenRecord()
             'Goes thru the customer Table to find name
-            num3 = Record.RecordCount
-            num = 0
-            num2 = num3 - 1
-            For num = 0 To num2
+            For row = 0 To Record.RecordCount - 1
                 ' The match ignores case, and only the first matching row is deleted before the
                 ' method exits.
                 If txtCustomer.Text = CType(Record.Fields("CustomerName").Value, Object) Then
@@ -75,22 +69,19 @@ Public Class Customer
                     Exit Sub
                 End If
                 Record.MoveNext()
-            Next num
+            Next row
             cnn.Close()
         End If
     End Sub
     Public Sub Add()
-        Dim num As Integer = 0
-        Dim num1, num2 As Integer
+        Dim row As Integer = 0
         If txtCustomer.Text = "" Then
             MsgBox("Please enter customer name")
             Exit Sub
         End If
-        num = 0
         OpenRecord()
         'Check for Same Customer Name
-        num1 = Record.RecordCount
-        For num = 0 To num1 - 1
+        For row = 0 To Record.RecordCount - 1
             ' Option Compare Text makes this match ignore case, so "smith" counts as a duplicate
             ' of "Smith".
             If txtCustomer.Text = CType(Record.Fields("CustomerName").Value, Object) Then
@@ -99,7 +90,7 @@ Public Class Customer
                 Exit Sub
             End If
             Record.MoveNext()
-        Next num
+        Next row
         'If NO MATCH Add Customer to file
         Record.AddNew()
         ' Writes the text box value into the new row's CustomerName field and saves it.
