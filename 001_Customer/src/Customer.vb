@@ -18,7 +18,7 @@ Public Class Customer
         txtCustomer.Text = ""
         ' On an empty table the upper bound is -1, so the loop adds nothing.
         For row = 0 To Record.RecordCount - 1
-            lstCustomer.Items.Add(CType(Record.Fields("CustomerName").Value, Object))
+            lstCustomer.Items.Add(Record.Fields("CustomerName").Value)
             Record.MoveNext()
         Next row
         ' Every operation opens its own connection through OpenRecord and closes it when done.
@@ -61,7 +61,7 @@ Public Class Customer
             For row = 0 To Record.RecordCount - 1
                 ' The match ignores case, and only the first matching row is deleted before the
                 ' method exits.
-                If txtCustomer.Text = CType(Record.Fields("CustomerName").Value, Object) Then
+                If txtCustomer.Text = Record.Fields("CustomerName").Value Then
                     'If customer name is found then delete and exit 
                     Record.Delete()
                     cnn.Close()
@@ -84,7 +84,7 @@ Public Class Customer
         For row = 0 To Record.RecordCount - 1
             ' Option Compare Text makes this match ignore case, so "smith" counts as a duplicate
             ' of "Smith".
-            If txtCustomer.Text = CType(Record.Fields("CustomerName").Value, Object) Then
+            If txtCustomer.Text = Record.Fields("CustomerName").Value Then
                 MsgBox("The customer name already exist ")
                 cnn.Close()
                 Exit Sub
@@ -94,7 +94,7 @@ Public Class Customer
         'If NO MATCH Add Customer to file
         Record.AddNew()
         ' Writes the text box value into the new row's CustomerName field and saves it.
-        Record.Update("CustomerName", CType(CStr(txtCustomer.Text), Object))
+        Record.Update("CustomerName", txtCustomer.Text)
         cnn.Close()
         ViewRefresh()
     End Sub
