@@ -128,23 +128,23 @@ Public Class Customer
 
     End Sub
 
-    Private Sub Company_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Customer_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'This event handles the initial arrangement of controls
         ArrangeControls()
     End Sub
 
-    Private Sub Company_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub Customer_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         'This event handles the rearrangement of controls 
         'when the control is being resized
         ArrangeControls()
     End Sub
 
-    Private Sub lstSupplier_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstCustomer.SelectedIndexChanged
+    Private Sub lstCustomer_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstCustomer.SelectedIndexChanged
         ' Selecting a name fills the text box, which Delete then matches against.
         txtCustomer.Text = lstCustomer.Text
     End Sub
 
-    Private Sub txtSupplier_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCustomer.Click
+    Private Sub txtCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCustomer.Click
         txtCustomer.Text = ""
     End Sub
 
