@@ -41,8 +41,8 @@ Public Class Customer
         cnn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & FileName & ";Persist Security Info=false"
         cnn.Open()
 
-        ' A static cursor is needed so RecordCount gives the real row count that the loops below
-        ' depend on.
+        ' A static cursor is needed so RecordCount gives the real row count that the loops in
+        ' LoadData, Delete and Add depend on.
         Record.Open("Customer", cnn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
 
     End Sub
