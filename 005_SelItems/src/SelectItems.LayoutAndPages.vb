@@ -950,7 +950,7 @@ Partial Public Class SelectItems
     ''' <summary>
     ''' Clicking the panel background outside the rows clears the row highlight.
     ''' </summary>
-    Private Sub Items_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
+    Private Sub SelectItems_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
 
         UnSelectRow(SelRowNo)
 
@@ -960,7 +960,7 @@ Partial Public Class SelectItems
     ''' Start with the fixed column widths; Resize recomputes the description width from the control
     ''' size.
     ''' </summary>
-    Private Sub Items_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SelectItems_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ItemCodeWidth = ItemCodeColWidth
         ItemDesWidth = ItemDesColWidth
@@ -1049,7 +1049,7 @@ Partial Public Class SelectItems
     ''' <summary>
     ''' Widths depend on the control width, so every resize redoes the whole layout.
     ''' </summary>
-    Private Sub Items_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub SelectItems_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         ArrangeControls()
     End Sub
 
