@@ -621,17 +621,17 @@ Partial Public Class SelectItems
     ''' RowSelected is cleared for any RNo, even one outside 1 to 20.
     ''' </summary>
     Private Sub UnSelectRow(ByVal RNo As Integer)
-        Dim BFont As New Font("Arial", 9, FontStyle.Regular)
+        Dim RegularFont As New Font("Arial", 9, FontStyle.Regular)
         Select Case RNo
             Case 1
                 With txtIC1
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
                 End With
                 With txtID1
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
                 End With
 
@@ -639,13 +639,13 @@ Partial Public Class SelectItems
             Case 2
                 With txtIC2
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID2
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
                 End With
 
@@ -653,13 +653,13 @@ Partial Public Class SelectItems
             Case 3
                 With txtIC3
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID3
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
@@ -668,14 +668,14 @@ Partial Public Class SelectItems
             Case 4
                 With txtIC4
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
 
                 End With
                 With txtID4
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
@@ -684,13 +684,13 @@ Partial Public Class SelectItems
             Case 5
                 With txtIC5
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID5
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
                 End With
 
@@ -698,13 +698,13 @@ Partial Public Class SelectItems
             Case 6
                 With txtIC6
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID6
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
 
@@ -714,26 +714,26 @@ Partial Public Class SelectItems
             Case 7
                 With txtIC7
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID7
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
                 End With
 
             Case 8
                 With txtIC8
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID8
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
@@ -742,13 +742,13 @@ Partial Public Class SelectItems
             Case 9
                 With txtIC9
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID9
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
                 End With
 
@@ -756,13 +756,13 @@ Partial Public Class SelectItems
             Case 10
                 With txtIC10
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID10
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
@@ -771,13 +771,13 @@ Partial Public Class SelectItems
             Case 11
                 With txtIC11
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID11
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
                 End With
 
@@ -785,13 +785,13 @@ Partial Public Class SelectItems
             Case 12
                 With txtIC12
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID12
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
@@ -800,13 +800,13 @@ Partial Public Class SelectItems
             Case 13
                 With txtIC13
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID13
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
@@ -815,13 +815,13 @@ Partial Public Class SelectItems
             Case 14
                 With txtIC14
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID14
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
                 End With
 
@@ -829,13 +829,13 @@ Partial Public Class SelectItems
             Case 15
                 With txtIC15
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID15
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
@@ -844,13 +844,13 @@ Partial Public Class SelectItems
             Case 16
                 With txtIC16
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID16
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
                 End With
 
@@ -858,13 +858,13 @@ Partial Public Class SelectItems
             Case 17
                 With txtIC17
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID17
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
 
                     .ForeColor = Color.Black
                 End With
@@ -873,13 +873,13 @@ Partial Public Class SelectItems
             Case 18
                 With txtIC18
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID18
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
@@ -888,13 +888,13 @@ Partial Public Class SelectItems
             Case 19
                 With txtIC19
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID19
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
@@ -903,13 +903,13 @@ Partial Public Class SelectItems
             Case 20
                 With txtIC20
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
 
                 End With
                 With txtID20
                     .BackColor = Color.White
-                    .Font = BFont
+                    .Font = RegularFont
                     .ForeColor = Color.Black
                 End With
 
