@@ -984,7 +984,7 @@ Partial Public Class SelectItems
         Dim TempSupplierList() As String
         Dim TempDescrList() As String
         Dim J As Integer
-        Dim TempFlag As Integer
+        Dim PlacedCount As Integer
         Dim Counter As Integer
         Dim Start As Integer
 
@@ -1006,20 +1006,20 @@ Partial Public Class SelectItems
         TempDescrList(0) = ItemDescription(0)
         TempSupplierList(0) = Supplier(0)
         TempRecList(0) = RecNo(0)
-        ' TempFlag counts the items already placed in the temporary arrays, which are kept in
+        ' PlacedCount counts the items already placed in the temporary arrays, which are kept in
         ' sorted order.
-        TempFlag = 1 ' Second Item to be read from Item List
+        PlacedCount = 1
 
         For Start = 1 To ItemListCount - 1
-            For Counter = 0 To TempFlag - 1
+            For Counter = 0 To PlacedCount - 1
                 ' With Option Compare Text this comparison ignores case. Because it is strict, a
                 ' new item goes after any placed item with an equal code, so equal codes keep
                 ' their original order. Example: codes B, A, C give B, then A, B, then A, B, C.
                 If ItemCode(Start) < TempCodeList(Counter) Then
-                    ' Shifts entries Counter to TempFlag - 1 one place right to open slot Counter.
+                    ' Shifts entries Counter to PlacedCount - 1 one place right to open slot Counter.
                     ' The J > 0 test keeps J - 1 from going below zero when the new item goes
                     ' first.
-                    For J = TempFlag To Counter Step -1
+                    For J = PlacedCount To Counter Step -1
                         If J > 0 Then
                             TempCodeList(J) = TempCodeList(J - 1)
                             TempDescrList(J) = TempDescrList(J - 1)
@@ -1032,24 +1032,24 @@ Partial Public Class SelectItems
                     TempSupplierList(Counter) = Supplier(Start)
                     TempRecList(Counter) = RecNo(Start)
 
-                    TempFlag += 1
+                    PlacedCount += 1
                     ' Skips the append below once the item has been inserted.
                     GoTo FoundPlace
                 End If
             Next
             ' Reached only when no placed code is greater, so the item goes at the end.
-            TempCodeList(TempFlag) = ItemCode(Start)
-            TempDescrList(TempFlag) = ItemDescription(Start)
-            TempSupplierList(TempFlag) = Supplier(Start)
-            TempRecList(TempFlag) = RecNo(Start)
-            TempFlag += 1
+            TempCodeList(PlacedCount) = ItemCode(Start)
+            TempDescrList(PlacedCount) = ItemDescription(Start)
+            TempSupplierList(PlacedCount) = Supplier(Start)
+            TempRecList(PlacedCount) = RecNo(Start)
+            PlacedCount += 1
 
 FoundPlace:
         Next Start
 
         'Assign Temporary Array Item to Original Array
 
-        For Start = 0 To TempFlag - 1
+        For Start = 0 To PlacedCount - 1
             ItemCode(Start) = TempCodeList(Start)
             ItemDescription(Start) = TempDescrList(Start)
             Supplier(Start) = TempSupplierList(Start)
