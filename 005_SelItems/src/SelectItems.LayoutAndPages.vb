@@ -7,11 +7,11 @@ Partial Public Class SelectItems
 
     Private Sub ArrangeControls()
 
-        Dim StarX As Integer = 10
-        Dim StarY As Integer = 10
+        Dim StartX As Integer = 10
+        Dim StartY As Integer = 10
 
-        Dim X As Integer = StarX
-        Dim Y As Integer = StarY
+        Dim X As Integer = StartX
+        Dim Y As Integer = StartY
 
         ' The description column takes the width left after the left margin, the code column and
         ' 20 pixels for the scroll bar; a 500-pixel control with a 100-pixel code column gives 500
@@ -35,7 +35,7 @@ Partial Public Class SelectItems
         End With
 
         Y = Y + 30
-        X = StarX
+        X = StartX
 
         With txtHItemCode
             .Left = X
@@ -55,13 +55,13 @@ Partial Public Class SelectItems
             .TabIndex = 44
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtHItemCode.Height - 1
 
         With VScrollBar1
             ' ItemDesColWidth returns the description width just worked out from the control's
             ' width, so the bar stays at the right of the resized column.
-            .Left = StarX - 1 + ItemCodeColWidth + ItemDesColWidth
+            .Left = StartX - 1 + ItemCodeColWidth + ItemDesColWidth
             .Top = Y
             .Width = 20
             .Height = (19 * txtIC1.Height) + 2
@@ -86,7 +86,7 @@ Partial Public Class SelectItems
             .TabIndex = 4
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC2
@@ -107,7 +107,7 @@ Partial Public Class SelectItems
             .TabIndex = 6
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC3
@@ -128,7 +128,7 @@ Partial Public Class SelectItems
             .TabIndex = 8
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC4
@@ -149,7 +149,7 @@ Partial Public Class SelectItems
             .TabIndex = 10
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC5
@@ -170,7 +170,7 @@ Partial Public Class SelectItems
             .TabIndex = 12
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC6
@@ -191,7 +191,7 @@ Partial Public Class SelectItems
             .TabIndex = 14
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC7
@@ -212,7 +212,7 @@ Partial Public Class SelectItems
             .TabIndex = 16
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC8
@@ -233,7 +233,7 @@ Partial Public Class SelectItems
             .TabIndex = 18
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC9
@@ -254,7 +254,7 @@ Partial Public Class SelectItems
             .TabIndex = 20
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC10
@@ -275,7 +275,7 @@ Partial Public Class SelectItems
             .TabIndex = 22
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC11
@@ -296,7 +296,7 @@ Partial Public Class SelectItems
             .TabIndex = 24
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC12
@@ -317,7 +317,7 @@ Partial Public Class SelectItems
             .TabIndex = 26
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC13
@@ -338,7 +338,7 @@ Partial Public Class SelectItems
             .TabIndex = 28
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC14
@@ -359,7 +359,7 @@ Partial Public Class SelectItems
             .TabIndex = 30
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC15
@@ -380,7 +380,7 @@ Partial Public Class SelectItems
             .TabIndex = 32
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC16
@@ -401,7 +401,7 @@ Partial Public Class SelectItems
             .TabIndex = 34
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC17
@@ -422,7 +422,7 @@ Partial Public Class SelectItems
             .TabIndex = 36
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC18
@@ -443,7 +443,7 @@ Partial Public Class SelectItems
             .TabIndex = 38
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC19
@@ -464,7 +464,7 @@ Partial Public Class SelectItems
             .TabIndex = 40
         End With
 
-        X = StarX
+        X = StartX
         Y = Y + txtIC1.Height - 1
 
         With txtIC20
