@@ -5,8 +5,6 @@ Imports ADODB
 Partial Public Class SelectItems
     Inherits System.Windows.Forms.UserControl
 
-    '-- Event handler for containing form.
-
     Private Sub SearchItem(ByVal ch As Char)
         Dim Index As Integer = 0
 
@@ -29,7 +27,7 @@ Partial Public Class SelectItems
         Next Index
         ' Only the rows on screen are tested, top to bottom, so the first visible match is
         ' highlighted. If no row matches, the current selection is left unchanged.
-        If Strings.Left(txtIC1.Text, 1) = CStr(ch) Then   'equal then search next
+        If Strings.Left(txtIC1.Text, 1) = CStr(ch) Then
             UnSelectRow(SelRowNo)
             SelRowNo = 1
             SelectRow(SelRowNo)
@@ -109,7 +107,6 @@ Partial Public Class SelectItems
             UnSelectRow(SelRowNo)
             SelRowNo = 20
             SelectRow(SelRowNo)
-        Else
         End If
     End Sub
 
