@@ -1,4 +1,3 @@
-Imports vb = Microsoft.VisualBasic
 Imports ADODB
 
 Partial Public Class SelectItems
