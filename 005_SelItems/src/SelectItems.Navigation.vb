@@ -1153,8 +1153,8 @@ FoundPlace:
     End Sub
 
     ''' <summary>
-    ''' All paging paths set VScrollBar1.Value rather than redrawing directly, so this handler is
-    ''' the one place where the visible rows are refilled for a new PageNo.
+    ''' The arrow, paging and wheel moves and the search set VScrollBar1.Value rather than
+    ''' redrawing directly, so this handler refills the visible rows for the new PageNo.
     ''' </summary>
     Private Sub VScrollBar1_ValueChanged(ByVal sender As Object, _
                                          ByVal e As System.EventArgs) Handles VScrollBar1.ValueChanged
