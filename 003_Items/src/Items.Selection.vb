@@ -11,7 +11,6 @@ Partial Public Class Items
     ''' not highlighted, and the edit fields keep their old values.
     ''' </summary>
     Private Sub SelectRow(ByVal RNo As Integer)
-        Dim ri As Integer
         Dim myFont As New System.Drawing.Font("Arial", 9, System.Drawing.FontStyle.Bold)
         Select Case RNo
             Case 1
@@ -365,7 +364,6 @@ Partial Public Class Items
     ''' one entry instead, provided there are more than 20 entries.
     ''' </summary>
     Private Sub ScrollDown()
-        Dim tt As Integer
         UnSelectRow(SelRowNo)
         SelRowNo = SelRowNo + 1
         If SelRowNo > 20 Then
@@ -464,7 +462,6 @@ Partial Public Class Items
     ''' simply stays on row 1.
     ''' </summary>
     Private Sub ScrollUp()
-        Dim tt As Integer
         UnSelectRow(SelRowNo)
         SelRowNo = SelRowNo - 1
         If SelRowNo < 1 Then
@@ -522,7 +519,6 @@ Partial Public Class Items
     ''' only clears RowSelected.
     ''' </summary>
     Private Sub UnSelectRow(ByVal RNo As Integer)
-        Dim ri As Integer
         Dim myFont As New System.Drawing.Font("Arial", 9, System.Drawing.FontStyle.Regular)
         Select Case RNo
             Case 1
