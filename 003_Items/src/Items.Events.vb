@@ -1,5 +1,3 @@
-#Region " Methods "
-
 Imports System.Drawing
 Imports System.Windows.Forms
 Imports ADODB
@@ -162,4 +160,3 @@ Partial Public Class Items
     End Sub
 
 End Class
-#End Region
