@@ -875,17 +875,17 @@ ROK:
     ''' Shifts the list by one entry per wheel event, whatever the size of Delta, and only when
     ''' there are more than 20 entries.
     ''' </summary>
-    Private Sub MouseWheelScroll(ByVal p As MouseEventArgs)
+    Private Sub MouseWheelScroll(ByVal e As MouseEventArgs)
         If PageListCount > 0 And PageListCount > 20 Then
             ' A negative Delta means the wheel was turned toward the user, which scrolls toward
             ' later entries.
-            If p.Delta < 0 Then
+            If e.Delta < 0 Then
                 PageNo = PageNo + 1
                 If PageNo > PageListCount - 20 Then PageNo = PageListCount - 20
                 VScrollBar1.Value = PageNo
             End If
 
-            If p.Delta > 0 Then
+            If e.Delta > 0 Then
                 PageNo = PageNo - 1
                 If PageNo < 0 Then PageNo = 0
                 VScrollBar1.Value = PageNo
