@@ -806,69 +806,69 @@ Partial Public Class Items
     ''' </summary>
     Private Sub SortItemData()
         Dim Count As Integer
-        Dim ri As Integer
+        Dim k As Integer
         Count = ItemListCount
         ' Dim X(Count) gives Count + 1 slots, indexes 0 to Count. The highest write happens at
-        ' ItemR = ItemListCount - 1, which stays in bounds.
+        ' SortedCount = ItemListCount - 1, which stays in bounds.
         Dim TmpICode(Count) As String
         Dim TmpIDes(Count) As String
         Dim TmpSupp(Count) As String
         Dim TmpRecNo(Count) As String
-        Dim ri1 As Integer
-        Dim ri2 As Integer
-        Dim ItemR As Integer
+        Dim Src As Integer
+        Dim Dest As Integer
+        Dim SortedCount As Integer
         ' With zero or one entry there is nothing to order. The temporary arrays above are already
         ' allocated but stay unused.
         If ItemListCount < 2 Then Exit Sub
-        ' The first entry seeds the sorted part. ItemR counts how many temporary slots are filled.
+        ' The first entry seeds the sorted part. SortedCount counts the filled temporary slots.
         TmpICode(0) = ItemCode(0)
         TmpIDes(0) = ItemDescription(0)
         TmpSupp(0) = Supplier(0)
         TmpRecNo(0) = RecNo(0)
-        ItemR = 1
-        For ri1 = 1 To ItemListCount - 1
-            For ri2 = 0 To ItemR - 1
+        SortedCount = 1
+        For Src = 1 To ItemListCount - 1
+            For Dest = 0 To SortedCount - 1
                 ' Finds the first sorted entry whose code is strictly greater than the new one,
                 ' and the new entry takes its place.
-                If ItemCode(ri1) < TmpICode(ri2) Then
+                If ItemCode(Src) < TmpICode(Dest) Then
                     ' Shifts the tail one slot right, from the end down to the insertion point.
-                    ' Example: sorted B, D with ItemR = 2 and new code C gives ri2 = 1. Slot 2
+                    ' Example: sorted B, D, SortedCount = 2 and new code C give Dest = 1. Slot 2
                     ' takes D, then slot 1 takes B and is overwritten by C, leaving B, C, D.
-                    For ri = ItemR To ri2 Step -1
+                    For k = SortedCount To Dest Step -1
                         ' Keeps the copy from reading index -1 when the new entry goes in front,
-                        ' that is when ri2 = 0.
-                        If ri > 0 Then
-                            TmpICode(ri) = TmpICode(ri - 1)
-                            TmpIDes(ri) = TmpIDes(ri - 1)
-                            TmpSupp(ri) = TmpSupp(ri - 1)
-                            TmpRecNo(ri) = TmpRecNo(ri - 1)
+                        ' that is when Dest = 0.
+                        If k > 0 Then
+                            TmpICode(k) = TmpICode(k - 1)
+                            TmpIDes(k) = TmpIDes(k - 1)
+                            TmpSupp(k) = TmpSupp(k - 1)
+                            TmpRecNo(k) = TmpRecNo(k - 1)
                         End If
                     Next
-                    TmpICode(ri2) = ItemCode(ri1)
-                    TmpIDes(ri2) = ItemDescription(ri1)
-                    TmpSupp(ri2) = Supplier(ri1)
-                    TmpRecNo(ri2) = RecNo(ri1)
-                    ItemR = ItemR + 1
+                    TmpICode(Dest) = ItemCode(Src)
+                    TmpIDes(Dest) = ItemDescription(Src)
+                    TmpSupp(Dest) = Supplier(Src)
+                    TmpRecNo(Dest) = RecNo(Src)
+                    SortedCount = SortedCount + 1
                     ' Acts as a continue. The entry is already placed, so the append below must be
                     ' skipped or the entry would be stored twice.
-                    GoTo ROK
+                    GoTo NextEntry
                 End If
             Next
             ' No larger code was found, so the entry goes at the end of the sorted part.
-            TmpICode(ItemR) = ItemCode(ri1)
-            TmpIDes(ItemR) = ItemDescription(ri1)
-            TmpSupp(ItemR) = Supplier(ri1)
-            TmpRecNo(ItemR) = RecNo(ri1)
-            ItemR = ItemR + 1
-ROK:
+            TmpICode(SortedCount) = ItemCode(Src)
+            TmpIDes(SortedCount) = ItemDescription(Src)
+            TmpSupp(SortedCount) = Supplier(Src)
+            TmpRecNo(SortedCount) = RecNo(Src)
+            SortedCount = SortedCount + 1
+NextEntry:
         Next
-        ' ItemR equals ItemListCount here, so every entry is copied back and the original arrays
-        ' are overwritten in sorted order.
-        For ri = 0 To ItemR - 1
-            ItemCode(ri) = TmpICode(ri)
-            ItemDescription(ri) = TmpIDes(ri)
-            Supplier(ri) = TmpSupp(ri)
-            RecNo(ri) = TmpRecNo(ri)
+        ' SortedCount equals ItemListCount here, so every entry is copied back and the original
+        ' arrays are overwritten in sorted order.
+        For k = 0 To SortedCount - 1
+            ItemCode(k) = TmpICode(k)
+            ItemDescription(k) = TmpIDes(k)
+            Supplier(k) = TmpSupp(k)
+            RecNo(k) = TmpRecNo(k)
         Next
     End Sub
     ''' <summary>
