@@ -2,7 +2,7 @@ Option Compare Text
 Option Strict Off
 Option Explicit On
 
-Imports adodb
+Imports ADODB
 Partial Public Class Items
 	Inherits System.Windows.Forms.UserControl
     ''' <summary>
