@@ -9,7 +9,7 @@ Public Class frmItems
     ''' Keeps the item grid below the 25-pixel toolbar and 30 pixels narrower than the form. Runs on
     ''' every resize, so the grid width follows the form.
     ''' </summary>
-    Private Sub ArrangeCotrols()
+    Private Sub ArrangeControls()
         ''item grid control
         Items1.Left = 10
         Items1.Top = 30
@@ -29,7 +29,7 @@ Public Class frmItems
     End Sub
 
     Private Sub frmItems_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
-        ArrangeCotrols()
+        ArrangeControls()
     End Sub
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
