@@ -33,7 +33,7 @@ Public Class frmUsers
 
             For t = 0 To MainClass.Record.RecordCount - 1
                 If MainClass.Record.Fields("UserName").Value = UserName1 Then
-                    MainClass.Record.Delete(1)
+                    MainClass.Record.Delete(ADODB.AffectEnum.adAffectCurrent)
                     Exit For
                 Else
                     MainClass.Record.MoveNext()
