@@ -4,7 +4,7 @@ Public Class frmPrinterSetUp
     Inherits System.Windows.Forms.Form
 
     Dim objUserSettings As UserSettings = Nothing
-    Dim lngSelected As Integer
+    Dim SelectedPrinter As Integer
 
 #Region " Windows Form Designer generated code "
 
@@ -20,20 +20,20 @@ Public Class frmPrinterSetUp
 
 #End Region
 
-    Private Sub PrinterPrefForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPrinterSetUp_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         objUserSettings = New UserSettings()
 
-        lngSelected = objUserSettings.GetSelectedPrinterPreference(System.Net.Dns.GetHostName())
+        SelectedPrinter = objUserSettings.GetSelectedPrinterPreference(System.Net.Dns.GetHostName())
 
-        Dim c1 As New DataGridViewTextBoxColumn
-        c1.HeaderText = "Printer Code"
-        styleGrid.Columns.Add(c1)
+        Dim CodeColumn As New DataGridViewTextBoxColumn
+        CodeColumn.HeaderText = "Printer Code"
+        styleGrid.Columns.Add(CodeColumn)
 
         'add printer setup
-        Dim c2 As New DataGridViewTextBoxColumn
-        c2.HeaderText = "Printer"
-        styleGrid.Columns.Add(c2)
+        Dim PrinterColumn As New DataGridViewTextBoxColumn
+        PrinterColumn.HeaderText = "Printer"
+        styleGrid.Columns.Add(PrinterColumn)
 
         Dim i As Integer
         ' Row i's header shows installed printer i, so the row order follows the system's printer
@@ -44,7 +44,7 @@ Public Class frmPrinterSetUp
             ListBox1.Items.Add(PrinterSettings.InstalledPrinters.Item(i))
         Next
         ' The saved printer is selected, so OK keeps it; -1 is the default printer.
-        If lngSelected < ListBox1.Items.Count Then ListBox1.SelectedIndex = lngSelected
+        If SelectedPrinter < ListBox1.Items.Count Then ListBox1.SelectedIndex = SelectedPrinter
 
         i = 0
         Dim hostSettings As HostViewSettings = objUserSettings.GetHostViewPreference(System.Net.Dns.GetHostName())
