@@ -17,14 +17,14 @@ Public Class frmSupplier
         End With
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSupplier_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MainClass = New Class1
         ' The file name must be set before LoadData, because the designer leaves it as Nothing.
         Company1.SetFileName = MainClass.GetFileName
         Company1.LoadData()
     End Sub
 
-    Private Sub Form1_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub frmSupplier_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Call ArrangeControls()
     End Sub
    
