@@ -121,8 +121,8 @@ Public Class frmLogin
             Case "Admin"
                 frmInstallationForm.lstType.Enabled = True
                 frmInstallationForm.txtSearch.Enabled = True
-                frmInstallationForm.toolsAddNewProject.Enabled() = True
-                frmInstallationForm.toolsItems.Enabled() = True
+                frmInstallationForm.toolsAddNewProject.Enabled = True
+                frmInstallationForm.toolsItems.Enabled = True
                 frmInstallationForm.toolsViewRefresh.Enabled = True
                 frmInstallationForm.AddNewProjectToolStripMenuItem.Enabled = True
                 frmInstallationForm.RefreshToolStripMenuItem.Enabled = True
@@ -131,8 +131,8 @@ Public Class frmLogin
             Case "User"
                 frmInstallationForm.lstType.Enabled = True
                 frmInstallationForm.txtSearch.Enabled = True
-                frmInstallationForm.toolsAddNewProject.Enabled() = True
-                frmInstallationForm.toolsItems.Enabled() = True
+                frmInstallationForm.toolsAddNewProject.Enabled = True
+                frmInstallationForm.toolsItems.Enabled = True
                 frmInstallationForm.toolsViewRefresh.Enabled = True
 
                 frmInstallationForm.AddNewProjectToolStripMenuItem.Enabled = True
@@ -150,9 +150,9 @@ Public Class frmLogin
                 frmInstallationForm.toolsItems.Enabled = False
                 frmInstallationForm.toolsViewRefresh.Enabled = False
 
-                frmInstallationForm.AddNewProjectToolStripMenuItem.Enabled() = False
-                frmInstallationForm.RefreshToolStripMenuItem.Enabled() = False
-                frmInstallationForm.ItemsToolStripMenuItem1.Enabled() = False
+                frmInstallationForm.AddNewProjectToolStripMenuItem.Enabled = False
+                frmInstallationForm.RefreshToolStripMenuItem.Enabled = False
+                frmInstallationForm.ItemsToolStripMenuItem1.Enabled = False
                 frmInstallationForm.UsersToolStripMenuItem.Enabled = False
                 frmInstallationForm.TreeView1.Nodes.Clear()
 
