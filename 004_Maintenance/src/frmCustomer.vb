@@ -62,13 +62,13 @@ Public Class frmCustomer
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Dim i As Integer
-        Dim CustName As String
+        Dim SelCustomer As String
 
-        CustName = Customer1.GetCustomerName
+        SelCustomer = Customer1.GetCustomerName
         ' Any one Main row naming this customer blocks the delete. If Main has no rows, the delete
         ' always goes ahead.
         For i = 0 To MainListCount - 1
-            If CustName = Me.CustName(i) Then
+            If SelCustomer = CustName(i) Then
                 MsgBox("There are projects in the database for this customer . Delete all the projects for this customer and then you can delete this customer")
                 Exit Sub
             End If
