@@ -46,7 +46,7 @@ Namespace Company
         End Sub
         Public Sub Delete()
             'Used to delete the supplier from Supplier
-            Dim num As Integer
+            Dim i As Integer
 
             If txtSupplier.Text = "" Then
                 MsgBox("Please enter supplier name")
@@ -55,7 +55,7 @@ Namespace Company
 
             If MsgBox("Are you sure you want to delete this supplier?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo, "Delete Supplier") = MsgBoxResult.Yes Then
                 OpenRecord()
-                For num = 0 To Record.RecordCount - 1
+                For i = 0 To Record.RecordCount - 1
                     If txtSupplier.Text = Record.Fields("SupplierName").Value Then
                         Record.Delete()
                         cnn.Close()
@@ -63,26 +63,26 @@ Namespace Company
                         Exit Sub
                     End If
                     Record.MoveNext()
-                Next num
+                Next i
                 cnn.Close()
             End If
         End Sub
         Public Sub Add()
-            Dim num As Integer
+            Dim i As Integer
             If txtSupplier.Text = "" Then
                 MsgBox("Please enter supplier name")
                 Exit Sub
             End If
             OpenRecord()
             'Check for Same Supplier Name
-            For num = 0 To Record.RecordCount - 1
+            For i = 0 To Record.RecordCount - 1
                 If txtSupplier.Text = Record.Fields("SupplierName").Value Then
                     MsgBox("The supplier name already exist ")
                     cnn.Close()
                     Exit Sub
                 End If
                 Record.MoveNext()
-            Next num
+            Next i
             'If NO MATCH Add Supplier to file
             Record.AddNew()
             Record.Update("SupplierName", txtSupplier.Text)
