@@ -50,14 +50,14 @@ Public Class frmHelp
 
     End Sub
 
-    Private Sub BrowseHelp(ByVal sample As String)
+    Private Sub BrowseHelp(ByVal Topic As String)
         ' Help pages are read from a HelpFiles folder under the application's base directory.
         Dim dir As String = AppDomain.CurrentDomain.BaseDirectory() & "HelpFiles\"
 
         ' Any text without a Case leaves the current page showing. Group nodes fall through,
         ' except "Service History" and "Users", whose group text equals a topic's and so opens
         ' that page too.
-        Select Case sample
+        Select Case Topic
             Case "Introduction"
                 WebBrowser1.Navigate(dir & "index.htm")
             Case "Login"
