@@ -4,7 +4,6 @@
 ''' back to its table record.
 ''' </summary>
 Public Class frmServiceHistory
-    Dim Choco As Color = Color.FromArgb(159, 91, 21)
     Dim MainClass As Class1
     Dim AddFlag As Boolean
     Dim EditFlag As Boolean
@@ -28,7 +27,6 @@ Public Class frmServiceHistory
     Dim pFormNo() As Integer
 
     Dim PageListCount As Integer
-    Dim CurNo As Integer
     ''' <summary>
     ''' PageNo is the index in the p* arrays of the entry shown in row 1.
     ''' </summary>
@@ -309,7 +307,6 @@ Public Class frmServiceHistory
     ''' below it.
     ''' </summary>
     Private Sub ArrangeGB()
-        Dim FontName As New Font("Arial", 10, FontStyle.Regular, GraphicsUnit.Point)
         Dim FontHead As New Font("Arial", 11, FontStyle.Bold Or FontStyle.Italic, GraphicsUnit.Point)
         Dim BtHt As Integer
         Dim BtWdth As Integer
