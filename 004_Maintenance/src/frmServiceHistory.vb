@@ -314,7 +314,7 @@ Public Class frmServiceHistory
         BtWdth = 100
         Dim GBTop As Integer
         Dim GridLeft As Integer
-        Dim GridHt As Integer
+        Dim SerColWidth As Integer
         Dim nHDateLeft As Integer
         Dim nHDateWidth As Integer
         Dim nDateLeft As Integer
@@ -327,7 +327,7 @@ Public Class frmServiceHistory
         GBTop = 150
         GridLeft = 50
 
-        GridHt = 500
+        SerColWidth = 500
 
         nHDateLeft = 20
         nHDateWidth = 100
@@ -338,8 +338,8 @@ Public Class frmServiceHistory
 
         nSerTop = 30
 
-        nHSerWidth = GridHt
-        nSerWidth = GridHt
+        nHSerWidth = SerColWidth
+        nSerWidth = SerColWidth
 
         With txtGbHDate
             .Top = nSerTop
