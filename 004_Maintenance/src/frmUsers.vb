@@ -231,13 +231,13 @@ Public Class frmUsers
         Dim UserNameLen As Integer
         Dim PasswordLen As Integer
 
-        Dim EncriptedString As String
+        Dim EncryptedString As String
 
         UserType1 = ""
         UserNameLen = 0
         PasswordLen = 0
 
-        EncriptedString = ""
+        EncryptedString = ""
 
         If optAdmin.Checked = True Then
             UserType1 = "01"
@@ -248,9 +248,9 @@ Public Class frmUsers
         UserNameLen = Len(UserName1)
         PasswordLen = Len(Password1)
 
-        EncriptedString = UserType1 + Format(UserNameLen, "0#") + Format(PasswordLen, "0#") + UserName1 + Password1
+        EncryptedString = UserType1 + Format(UserNameLen, "0#") + Format(PasswordLen, "0#") + UserName1 + Password1
 
-        Return EncriptedString
+        Return EncryptedString
     End Function
     Private Sub Save()
         Dim t As Integer
