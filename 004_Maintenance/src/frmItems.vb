@@ -21,8 +21,8 @@ Public Class frmItems
 
     Private Sub frmItems_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         MainClass = New Class1
-        ' The file name must be set before the supplier list and data load, since both come after
-        ' it.
+        ' The file name must be set first, since the supplier list and the data are both read from
+        ' that file.
         Items1.SetFileName = MainClass.GetFileName()
         Items1.LoadSupplier()
         Items1.LoadData()
