@@ -9,7 +9,7 @@ Partial Public Class frmInstallationForm
     Private Sub ClearPageMemory()
         ' The range 0 to 499 is fixed, so every page array must hold at least 500 entries or this
         ' throws IndexOutOfRangeException. LoadPage writes into the same arrays, so a system with
-        ' SlNos above 500 also fails there.
+        ' more than 501 rows also fails there.
         For ctr As Integer = 0 To 499
             pSlNo(ctr) = ""
             pItemCode(ctr) = ""
@@ -27,35 +27,35 @@ Partial Public Class frmInstallationForm
     Private Sub LoadPage()
         ClearPageMemory()
         Dim PgCounter As Integer = 0
-        Dim tctr As Integer
+        Dim Index As Integer
         ' This first pass counts only the rows of the chosen system.
-        For tctr = 0 To ArrayListCount - 1
+        For Index = 0 To ArrayListCount - 1
             ' Option Compare Text makes this comparison case-insensitive, so "Pump" and "PUMP"
             ' count as the same system.
-            If SelSystem = aSystem(tctr) Then
+            If SelSystem = aSystem(Index) Then
                 PgCounter = PgCounter + 1
             End If
         Next
         ' The chosen system's rows in the order of their SlNo values; rows with the same value keep
         ' their order in the list. With SlNos 1, 2 and 4, SlNo 4 goes to slot 2.
         Dim SlNoOrder As List(Of Integer) = (From r In Enumerable.Range(0, ArrayListCount) Where SelSystem = aSystem(r) Order By Val(aSlNo(r)) Select r).ToList()
-        For tctr = 0 To PgCounter - 1
-            Dim ttctr As Integer
-            For ttctr = 0 To ArrayListCount - 1
-                ' Page slot tctr takes the row that is tctr-th in SlNo order, so rows are placed by
+        For Index = 0 To PgCounter - 1
+            Dim Row As Integer
+            For Row = 0 To ArrayListCount - 1
+                ' Page slot Index takes the row that is Index-th in SlNo order, so rows are placed by
                 ' serial number, not by their order in the table. Val reads only the leading
                 ' digits, so "3a" counts as 3, and a blank or non-numeric SlNo counts as 0.
-                If SelSystem = aSystem(ttctr) And ttctr = SlNoOrder(tctr) Then
-                    pSlNo(tctr) = aSlNo(ttctr)
-                    pItemCode(tctr) = aItemCode(ttctr)
-                    pItemDes(tctr) = aItemDes(ttctr)
-                    pQty(tctr) = aQty(ttctr)
-                    pSel(tctr) = False
+                If SelSystem = aSystem(Row) And Row = SlNoOrder(Index) Then
+                    pSlNo(Index) = aSlNo(Row)
+                    pItemCode(Index) = aItemCode(Row)
+                    pItemDes(Index) = aItemDes(Row)
+                    pQty(Index) = aQty(Row)
+                    pSel(Index) = False
                     ' Leaves the inner search at the match.
-                    GoTo gg
+                    GoTo NextSlot
                 End If
             Next
-gg:
+NextSlot:
         Next
     End Sub
 
