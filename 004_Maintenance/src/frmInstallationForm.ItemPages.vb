@@ -115,7 +115,6 @@ NextSlot:
         ProjItemListCount = ItemCounter
         ReDim ProjSlNo(ItemCounter)
         ReDim ProjItemCode(ItemCounter)
-        ReDim ProjItemCode(ItemCounter)
         ReDim ProjItemDes(ItemCounter)
         ReDim ProjQty(ItemCounter)
         ReDim ProjSystem(ItemCounter)
