@@ -13,9 +13,9 @@ Partial Public Class frmInstallationForm
         ShowForm()
         ShowItems()
 
-        Dim My_Load As Integer
-        Dim My_FCtop As Integer
-        Dim My_FCLeft As Integer
+        Dim LabelLeft As Integer
+        Dim FirstTop As Integer
+        Dim FieldWidth As Integer
 
         Dim My_CALeft As Integer
         Dim My_CATop As Integer
@@ -45,7 +45,6 @@ Partial Public Class frmInstallationForm
         Vl = 10
         Vt = 10
         Dim MaxLength As Integer = 50
-        Dim y As Integer = 30
 
         Dim top As Integer = 50
 
@@ -201,85 +200,85 @@ Partial Public Class frmInstallationForm
             .MaxLength = MaxLength
         End With
 
-        ' From here My_FCLeft holds the text-box width (175), not a left position. My_Load and
-        ' My_FCtop restart the 10,20 margins for the project group.
-        My_Load = My_CALeft
-        My_FCtop = My_CATop
-        My_FCLeft = textwidth
+        ' FieldWidth holds the text-box width (175). LabelLeft and FirstTop restart the 10,20
+        ' margins for the project group.
+        LabelLeft = My_CALeft
+        FirstTop = My_CATop
+        FieldWidth = textwidth
 
         With gbProject
             .Left = TreeView1.Right + 12
             .Top = lblSearch.Top
-            .Width = My_Load + lblISDate.Width + Hl + My_FCLeft + 10
+            .Width = LabelLeft + lblISDate.Width + Hl + FieldWidth + 10
             ' Height 20 + 125 + 10 = 155 holds five rows with tops at 20, 45, 70, 95 and 120.
-            .Height = My_FCtop + (spacing * 5) + 10
+            .Height = FirstTop + (spacing * 5) + 10
         End With
 
 
         With lblCompany
-            .Left = My_Load
-            .Top = My_FCtop
+            .Left = LabelLeft
+            .Top = FirstTop
         End With
 
         With txtCompany
             ' Project fields line up on lblISDate's width. Only its Width is read, so laying
             ' lblISDate out further down does not move this column.
-            .Left = My_Load + lblISDate.Width + Hl
-            .Top = My_FCtop
-            .Width = My_FCLeft
+            .Left = LabelLeft + lblISDate.Width + Hl
+            .Top = FirstTop
+            .Width = FieldWidth
             .MaxLength = MaxLength
             .ReadOnly = True
             .TabIndex = 314
         End With
 
         With lblProjectName
-            .Left = My_Load
-            .Top = My_FCtop + (spacing * 1)
+            .Left = LabelLeft
+            .Top = FirstTop + (spacing * 1)
         End With
 
         With txtProjectName
-            .Left = My_Load + lblISDate.Width + Hl
-            .Top = My_FCtop + (spacing * 1)
-            .Width = My_FCLeft
+            .Left = LabelLeft + lblISDate.Width + Hl
+            .Top = FirstTop + (spacing * 1)
+            .Width = FieldWidth
             .MaxLength = MaxLength
             .ReadOnly = True
             .TabIndex = 315
         End With
 
         With lblSiteName
-            .Left = My_Load
-            .Top = My_FCtop + (spacing * 2)
+            .Left = LabelLeft
+            .Top = FirstTop + (spacing * 2)
         End With
 
         With txtSiteName
-            .Left = My_Load + lblISDate.Width + Hl
-            .Top = My_FCtop + (spacing * 2)
-            .Width = My_FCLeft
+            .Left = LabelLeft + lblISDate.Width + Hl
+            .Top = FirstTop + (spacing * 2)
+            .Width = FieldWidth
             .MaxLength = MaxLength
             .TabIndex = 2
         End With
 
         With lblISDate
-            .Left = My_Load
-            .Top = My_FCtop + (spacing * 3)
+            .Left = LabelLeft
+            .Top = FirstTop + (spacing * 3)
         End With
 
         ' No Width is set, so txtISDate and txtFormNo keep the width they already have.
         With txtISDate
-            .Left = My_Load + lblISDate.Width + Hl
-            .Top = My_FCtop + (spacing * 3)
+            .Left = LabelLeft + lblISDate.Width + Hl
+            .Top = FirstTop + (spacing * 3)
 
             .MaxLength = MaxLength
             .TabIndex = 3
         End With
         With lblFormNo
-            .Left = My_Load
-            .Top = My_FCtop + (spacing * 4)
+            .Left = LabelLeft
+            .Top = FirstTop + (spacing * 4)
         End With
 
         With txtFormNo
-            .Left = My_Load + lblISDate.Width + Hl
-            .Top = My_FCtop + (spacing * 4)
+            .Left = LabelLeft + lblISDate.Width + Hl
+            .Top = FirstTop + (spacing * 4)
 
             .MaxLength = MaxLength
             .ReadOnly = True
@@ -293,10 +292,10 @@ Partial Public Class frmInstallationForm
         Dim My_WTop As Integer = My_CATop
 
 
-        ' A keeps the 175-pixel text width for the group width and the warranty combo. textwidth
-        ' then drops to 100 for the date and amount boxes that follow.
-        Dim A As Integer
-        A = textwidth
+        ' ComboWidth keeps the 175-pixel text width for the group width and the warranty combo.
+        ' textwidth then drops to 100 for the date and amount boxes that follow.
+        Dim ComboWidth As Integer
+        ComboWidth = textwidth
         textwidth = 100
 
         With gbWarrantyStatus
@@ -304,7 +303,7 @@ Partial Public Class frmInstallationForm
             .Top = Vt
             ' Width is sized for the 175-pixel combo, not the 100-pixel boxes: 10 + label + 20 +
             ' 175 + 10. Height is 20 + 150 + 10 = 180.
-            .Width = My_WLeft + lblTypeOfWarranty.Width + Hl + A + 10
+            .Width = My_WLeft + lblTypeOfWarranty.Width + Hl + ComboWidth + 10
             .Height = My_WTop + (spacing * 6) + 10
         End With
         With lblStatus
@@ -329,7 +328,7 @@ Partial Public Class frmInstallationForm
         With comWarrantyType
             .Left = My_WLeft + lblTypeOfWarranty.Width + Hl
             .Top = My_WTop + spacing + 5
-            .Width = A
+            .Width = ComboWidth
             .TabIndex = 317
         End With
 
@@ -402,51 +401,51 @@ Partial Public Class frmInstallationForm
             .Height = gbNotes.Height - 30
         End With
 
-        My_Load = My_CALeft
-        My_FCtop = My_CATop
-        My_FCLeft = 100
+        LabelLeft = My_CALeft
+        FirstTop = My_CATop
+        FieldWidth = 100
 
         With gbReferences
             .Left = Vl
             .Top = Vt
-            .Width = Vl + lblQtNo.Width + Hl + My_FCLeft + 10
+            .Width = Vl + lblQtNo.Width + Hl + FieldWidth + 10
             ' Three rows: 20 + 75 + 10 = 105.
-            .Height = My_FCtop + (spacing * 3) + 10
+            .Height = FirstTop + (spacing * 3) + 10
         End With
 
         With lblQtNo
-            .Left = My_Load
-            .Top = My_FCtop
+            .Left = LabelLeft
+            .Top = FirstTop
         End With
 
         With txtQtNo
-            .Left = My_Load + lblQtNo.Width + Hl
-            .Top = My_FCtop
-            .Width = My_FCLeft
+            .Left = LabelLeft + lblQtNo.Width + Hl
+            .Top = FirstTop
+            .Width = FieldWidth
             .MaxLength = MaxLength
         End With
 
         With lblInvNo
-            .Left = My_Load
-            .Top = My_FCtop + (spacing * 1)
+            .Left = LabelLeft
+            .Top = FirstTop + (spacing * 1)
         End With
 
         With txtInvNo
-            .Left = My_Load + lblQtNo.Width + Hl
-            .Top = My_FCtop + (spacing * 1)
-            .Width = My_FCLeft
+            .Left = LabelLeft + lblQtNo.Width + Hl
+            .Top = FirstTop + (spacing * 1)
+            .Width = FieldWidth
             .MaxLength = MaxLength
         End With
 
         With lblDONo
-            .Left = My_Load
-            .Top = My_FCtop + (spacing * 2)
+            .Left = LabelLeft
+            .Top = FirstTop + (spacing * 2)
         End With
 
         With txtDONo
-            .Left = My_Load + lblQtNo.Width + Hl
-            .Top = My_FCtop + (spacing * 2)
-            .Width = My_FCLeft
+            .Left = LabelLeft + lblQtNo.Width + Hl
+            .Top = FirstTop + (spacing * 2)
+            .Width = FieldWidth
             .MaxLength = MaxLength
         End With
 
