@@ -210,8 +210,8 @@ LocateDB:
         Dim length As Integer
         Dim J As Integer
         Dim ProjPart As String
-        Dim ch() As String
-        Dim PrevSelPath As String = ""
+        Dim Chars() As String
+        Dim NodePath As String = ""
 
         CustPart = ""
         ProjPart = ""
@@ -219,28 +219,28 @@ LocateDB:
         ' Pending edits are offered for saving before the selection changes, because saving uses
         ' the old SelFormNo.
         AskToSave()
-        PrevSelPath = e.Node.FullPath
+        NodePath = e.Node.FullPath
 
-        length = Len(PrevSelPath)
+        length = Len(NodePath)
 
-        ' This array has length + 1 slots. The last slot is left empty, so the loop at 183 that
-        ' reads up to index length adds nothing for it.
-        ReDim ch(length)
+        ' This array has length + 1 slots. The last slot is left empty, so the project loop below
+        ' that reads up to index length adds nothing for it.
+        ReDim Chars(length)
 
         For I = 0 To length - 1
-            ch(I) = Strings.Left(PrevSelPath, 1)
-            PrevSelPath = Strings.Right(PrevSelPath, Len(PrevSelPath) - 1)
+            Chars(I) = Strings.Left(NodePath, 1)
+            NodePath = Strings.Right(NodePath, Len(NodePath) - 1)
         Next
 
         ' Only the first backslash splits the path, so any later backslash stays in the project
         ' part. A top-level node has no backslash, and both parts stay empty.
         For I = 0 To length - 1
-            If ch(I) = "\" Then
+            If Chars(I) = "\" Then
                 For J = 0 To I - 1
-                    CustPart = CustPart & ch(J)
+                    CustPart = CustPart & Chars(J)
                 Next
                 For J = I + 1 To length
-                    ProjPart = ProjPart & ch(J)
+                    ProjPart = ProjPart & Chars(J)
                 Next
                 Exit For
             End If
