@@ -154,7 +154,6 @@ LocateDB:
     Private Sub DisplayForm(ByVal CustName As String, ByVal ProjName As String)
         Dim I As Integer
 
-        I = 0
         ClearForm()
 
         For I = 0 To FormListCount - 1
@@ -193,7 +192,6 @@ LocateDB:
                 txtEmail.Text = Email(I)
                 txtWeb.Text = Web(I)
                 txtNotes.Text = Notes(I)
-                SelFormNo = CInt(FormNo(I))
                 Exit Sub
 
             End If
