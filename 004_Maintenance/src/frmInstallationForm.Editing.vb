@@ -248,11 +248,11 @@ Partial Public Class frmInstallationForm
                         txtIC17.Focus()
                 End Select
             Case Else
-                ' Key codes 48 to 57 are the top-row digit keys and 96 to 105 the numeric keypad
-                ' digits. Only these mark a quantity as changed.
-                If e.KeyCode >= 48 And e.KeyCode <= 57 Then
+                ' Only the top-row digit keys and the numeric keypad digits mark a quantity as
+                ' changed.
+                If e.KeyCode >= Keys.D0 And e.KeyCode <= Keys.D9 Then
                     PageDataChanged = True
-                ElseIf e.KeyCode >= 96 And e.KeyCode <= 105 Then
+                ElseIf e.KeyCode >= Keys.NumPad0 And e.KeyCode <= Keys.NumPad9 Then
                     PageDataChanged = True
                 Else
                     ' Any other key clears the whole quantity box of the focused row, not just the
