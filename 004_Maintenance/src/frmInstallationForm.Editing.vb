@@ -298,14 +298,13 @@ Partial Public Class frmInstallationForm
         End Select
     End Sub
     Private Sub InsertRow(ByVal RNo As Integer)
-        Dim X, Y As Integer
-        X = RNo
+        Dim Y As Integer
 
         ' Moves every row from RNo onward one slot later. It works backwards from the end so each
         ' value is copied before it is overwritten. Slot 499 takes the value from 498, so when all
         ' slots are filled the last item is dropped.
         Y = 499
-        Do While Y >= X + 1
+        Do While Y >= RNo + 1
             ' A serial number is written only for rows that hold a code, description or quantity,
             ' so blank rows moved down keep whatever serial they had.
             If pItemCode(Y - 1) <> "" Or pItemDes(Y - 1) <> "" Or pQty(Y - 1) <> "" Then pSlNo(Y) = Y + 1
@@ -328,7 +327,7 @@ Partial Public Class frmInstallationForm
     ''' Removes row RNo by pulling every later row up one slot, then blanks the final slot.
     ''' </summary>
     Private Sub DelRow(ByVal RNo As Integer)
-        Dim X, Y As Integer
+        Dim X As Integer
         X = RNo
         Do While X <= 499
             pSlNo(X) = X + 1
