@@ -483,15 +483,13 @@ Partial Public Class frmInstallationForm
     ''' starts with the search text. Option Compare Text makes the prefix match ignore case.
     ''' </summary>
     Private Sub txtSearch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSearch.TextChanged
-        Dim X, Y As Integer
-        Dim S As String = ""
-        Y = 0
-        S = ""
+        Dim X, PrefixLength As Integer
+        Dim Prefix As String = ""
         UnSelCustomer()
-        S = txtSearch.Text
-        Y = Len(S)
+        Prefix = txtSearch.Text
+        PrefixLength = Len(Prefix)
         For X = 0 To TreeView1.Nodes.Count - 1
-            If Strings.Left(TreeView1.Nodes(X).Text, Y) = S Then
+            If Strings.Left(TreeView1.Nodes(X).Text, PrefixLength) = Prefix Then
                 TreeView1.Nodes(X).ForeColor = White
                 TreeView1.Nodes(X).BackColor = SteelBlue
                 Exit Sub
