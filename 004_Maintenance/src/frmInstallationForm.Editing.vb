@@ -506,21 +506,19 @@ Partial Public Class frmInstallationForm
     ''' </summary>
     Private Sub DeleteSystem()
         Dim result As MsgBoxResult
-        Dim I, A As Integer
+        Dim I As Integer
         Dim DelRec As Boolean
         result = MsgBox("Are you sure you want to delete the system " + SelSystem + " ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo)
         If result = MsgBoxResult.Yes Then
-            DelRec = CheckItemsInSystem()
-            If DelRec Then
+            If CheckItemsInSystem() Then
                 MsgBox("Please delete the items installed for this system and then delete the system")
                 Exit Sub
             End If
             MainClass = New Class1()
             MainClass.OpenRecord("SystemInstalled")
-            A = MainClass.Record.RecordCount
             ' Deletes only the first SystemInstalled row whose form number and system name both
             ' match.
-            For I = 0 To A - 1
+            For I = 0 To MainClass.Record.RecordCount - 1
                 DelRec = MainClass.Record.Fields("FormNo").Value = SelFormNo And MainClass.Record.Fields("SystemName").Value = SelSystem
                 If DelRec = True Then
                     MainClass.Record.Delete()
@@ -692,12 +690,11 @@ Partial Public Class frmInstallationForm
     ''' name is in the System field, while SystemInstalled uses SystemName.
     ''' </summary>
     Private Function CheckItemsInSystem() As Boolean
-        Dim X, Y As Integer
+        Dim X As Integer
         CheckItemsInSystem = False
         MainClass = New Class1
         MainClass.OpenRecord("ProjItems")
-        Y = MainClass.Record.RecordCount
-        For X = 0 To Y - 1
+        For X = 0 To MainClass.Record.RecordCount - 1
             If MainClass.Record.Fields("FormNo").Value = SelFormNo And MainClass.Record.Fields("System").Value = SelSystem Then
                 CheckItemsInSystem = True
                 Exit For
