@@ -69,7 +69,7 @@ Partial Public Class frmInstallationForm
         ' Deletes in the order service history, items, installed systems, then the form record.
         If MsgBox("Are you sure you want to delete this project " & SelProject & " ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             DeleteServiceHistory()
-            DeleteIems()
+            DeleteItems()
             ' Cleared before DeleteSystemInstalled runs, so that call sees no selected system.
             SelSystem = ""
             DeleteSystemInstalled()
@@ -117,7 +117,7 @@ Partial Public Class frmInstallationForm
         ' Same steps and order as the Delete Project menu command; change both together.
         If MsgBox("Are you sure you want to delete this project " & SelProject & " ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             DeleteServiceHistory()
-            DeleteIems()
+            DeleteItems()
             SelSystem = ""
             DeleteSystemInstalled()
             DeleteForm()

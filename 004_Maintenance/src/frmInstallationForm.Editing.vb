@@ -410,7 +410,7 @@ Partial Public Class frmInstallationForm
     ''' Deletes every ProjItems row for SelFormNo, whatever its system. It walks the recordset once,
     ''' RecordCount times, and closes the connection afterwards.
     ''' </summary>
-    Private Sub DeleteIems()
+    Private Sub DeleteItems()
         Dim X As Integer
         MainClass = New Class1
         MainClass.OpenRecord("ProjItems")
