@@ -202,12 +202,8 @@ Partial Public Class frmInstallationForm
     End Sub
 
     Private Sub MonthCalendar1_DateSelected(ByVal sender As Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles MonthCalendar1.DateSelected
-        Dim DateOption As String
-
         ' Any other value matches no case, so the calendar stays visible and no box changes.
-        DateOption = DateRequest     'The pupose is to eliminate the parameter
-
-        Select Case DateOption       'select the date either of the three
+        Select Case DateRequest       'select the date either of the three
             Case "Installation Date"
                 ' The date is converted to text in the current culture's date format.
                 txtISDate.Text = e.Start
