@@ -3,8 +3,6 @@ Imports ADODB
 Partial Public Class frmInstallationForm
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
     Dim Choco As System.Drawing.Color = Color.FromArgb(159, 91, 21)
     Dim SelBackColor As Color = Color.Blue, SelForeColor As Color = Color.White, DefBackColor As Color = Color.White, DefForeColor As Color = Color.Black
     ''' <summary>
