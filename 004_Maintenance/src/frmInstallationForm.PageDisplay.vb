@@ -5,7 +5,7 @@ Imports System
 Partial Public Class frmInstallationForm
     Inherits Form
 
-#Region "To display the first selected paga"
+#Region "To display the first selected page"
     ''' <summary>
     ''' Fills the 17 visible rows from consecutive array entries, starting at CurPos. Each row
     ''' button shows the array index itself, while the serial box shows whatever pSlNo holds at that
