@@ -268,7 +268,7 @@ Partial Public Class frmInstallationForm
 
     ''' <summary>
     ''' Shows the item picker over the grid and gives it the focus, so its keys and double-click
-    ''' reach the handlers above.
+    ''' reach its handlers in this form.
     ''' </summary>
     Private Sub ShowSelItems()
         SelectItems1.Visible = True
