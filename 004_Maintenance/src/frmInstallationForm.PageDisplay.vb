@@ -635,10 +635,10 @@ Partial Public Class frmInstallationForm
         SelectItems1.Visible = False
     End Sub
 
-    Private Sub SelectItems1_FormKeyDown(ByVal p As System.Windows.Forms.KeyEventArgs) Handles SelectItems1.FormKeyDown
+    Private Sub SelectItems1_FormKeyDown(ByVal e As System.Windows.Forms.KeyEventArgs) Handles SelectItems1.FormKeyDown
 
         ' Enter picks the item but leaves the list showing. Every other key is ignored here.
-        Select Case p.KeyCode
+        Select Case e.KeyCode
             Case Keys.Enter
                 Call PickItems()
         End Select
