@@ -2,7 +2,6 @@ Imports ADODB
 Imports Items
 Imports Customer
 Imports SystemInstalled
-Imports Company
 
 
 Partial Public Class frmInstallationForm
