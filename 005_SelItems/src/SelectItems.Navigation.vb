@@ -1061,15 +1061,15 @@ FoundPlace:
     ''' than 20 items. A negative Delta, from turning the wheel toward the user, moves down the
     ''' list.
     ''' </summary>
-    Private Sub MouseWheelScroll(ByVal p As MouseEventArgs)
+    Private Sub MouseWheelScroll(ByVal e As MouseEventArgs)
         If PageListCount > 0 And PageListCount > 20 Then
-            If p.Delta < 0 Then
+            If e.Delta < 0 Then
                 PageNo += 1
                 ' This is the same upper limit as in ScrollDown, so the last page stays full.
                 If PageNo > PageListCount - 20 Then PageNo = PageListCount - 20
                 VScrollBar1.Value = PageNo
             End If
-            If p.Delta > 0 Then
+            If e.Delta > 0 Then
                 PageNo -= 1
                 If PageNo < 0 Then PageNo = 0
                 VScrollBar1.Value = PageNo

@@ -74,6 +74,6 @@ Partial Public Class SelectItems
     ''' <summary>
     ''' Passes the whole KeyEventArgs on, so the host can read the key and its modifiers.
     ''' </summary>
-    Public Delegate Sub FormKeyDownEventHandler(ByVal p As System.Windows.Forms.KeyEventArgs)
+    Public Delegate Sub FormKeyDownEventHandler(ByVal e As System.Windows.Forms.KeyEventArgs)
 
 End Class
